@@ -285,7 +285,7 @@ Public Class ProgrammerMap
             For i = 0 To table.Rows.Count - 1
                 If Not Convert.IsDBNull(table.Rows(i)(ADDR_COL_NAME)) Then
                     If saveRead Then
-                        If Not Convert.IsDBNull(table.Rows(i)(READ_COL_NAME)) Then
+                        If Not Convert.IsDBNull(table.Rows(i)(READ_COL_NAME)) AndAlso CStr(table.Rows(i)(READ_COL_NAME)) <> "-1" Then
                             ' The value is followed by a lowercase "h" because OpenFile ends the
                             ' value at that letter.
                             writer.WriteLine(CType(table.Rows(i)(ADDR_COL_NAME), String) + "," + CType(table.Rows(i)(READ_COL_NAME), String).ToUpper + "h")

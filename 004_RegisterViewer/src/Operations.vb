@@ -131,9 +131,9 @@ Public Class Operations
     End Sub
 
     ''' <summary>
-    ''' Lays out the first 256 lines of the file as four columns of 64 rows. Row i holds lines
-    ''' i, i+64, i+128 and i+192. A file with fewer than 256 lines throws before anything is
-    ''' printed.
+    ''' Lays out the 256 register lines that follow the file's three header lines as four columns
+    ''' of 64 rows. Row i holds registers i, i+64, i+128 and i+192. A file with fewer than 256
+    ''' register lines throws before anything is printed.
     ''' </summary>
     Public Shared Sub PrintFileToDefaultPrinter(ByVal readfilename As String)
         Dim listtoprint As New ArrayList
@@ -150,6 +150,7 @@ Public Class Operations
                 If readline Is Nothing Then Exit While
                 listtoprint.Add(readline)
             End While
+            listtoprint.RemoveRange(0, 3)
 
             ' False overwrites any earlier temporary file instead of appending to it.
             streamout = New IO.StreamWriter(writefilename, False)
