@@ -91,6 +91,7 @@ Public Class RegViewMain
             Next
             count += 1
         Next
+        dgMap.DataSource = table
 
         mnuDSPLL.Visible = True
         ' Visible but disabled until an I2C device is selected.
