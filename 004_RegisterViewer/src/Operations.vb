@@ -139,7 +139,7 @@ Public Class Operations
         Dim listtoprint As New ArrayList
         Dim readline As String = ""
         Dim myPrintFunction As PrintMap
-        Dim writefilename As String = "c:\temp_canbedeleted.txt"
+        Dim writefilename As String = IO.Path.GetTempPath & "temp_canbedeleted.txt"
         Dim streamin As IO.StreamReader = Nothing
         Dim streamout As IO.StreamWriter = Nothing
 

@@ -19,6 +19,10 @@ Public Class PrintMap
         Dim topMargin As Single = ev.MarginBounds.Top
         Dim line As String = Nothing
 
+        ' Mono draws a print page in points, not in the hundredths of an inch that MarginBounds and
+        ' the font height are given in, so its page is scaled to match.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then ev.Graphics.ScaleTransform(0.72F, 0.72F)
+
         ' Calculate the number of lines per page.
         linesPerPage = ev.MarginBounds.Height / _
            printFont.GetHeight(ev.Graphics)

@@ -369,8 +369,8 @@ Public Class RegViewMain
         Try
             ' The print path exports to a fixed file, prints it, and overwrites the same file on
             ' every print.
-            Operations.ExportDataToTextFile("c:\exported_canbedeleted.txt", data, rbHex.Checked)
-            Operations.PrintFileToDefaultPrinter("c:\exported_canbedeleted.txt")
+            Operations.ExportDataToTextFile(IO.Path.GetTempPath & "exported_canbedeleted.txt", data, rbHex.Checked)
+            Operations.PrintFileToDefaultPrinter(IO.Path.GetTempPath & "exported_canbedeleted.txt")
             WriteStatus("Printing complete")
         Catch ex As Exception
             MsgBox("Printing the data to the text file failed possibly. Details: " & ex.Message, MsgBoxStyle.Exclamation, Me.Text)
