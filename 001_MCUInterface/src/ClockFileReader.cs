@@ -108,9 +108,8 @@ namespace MCUInterface
 						}
 						break;	// escape from loop
 					}
-					// Matched as a substring, so the test order matters: "#END_REGISTER_MAP" also
-					// contains "#REGISTER_MAP" and would be taken as a new start, reopening and
-					// truncating the temp file.
+					// Matched as a substring. "#END_REGISTER_MAP" does not contain "#REGISTER_MAP"
+					// (the '#' comes before END), so the end token reaches the branch below.
 					if (line.IndexOf("#REGISTER_MAP") > -1)
 					{
 						readNow = true;
@@ -284,8 +283,8 @@ namespace MCUInterface
 				}
 				else if (line.IndexOf("#REGISTER_MAP") > -1)
 				{
-					// Stops at the register map token. Because "#PROFILE" is a substring of
-					// "#END_PROFILE", the end token counts as another start, not an end.
+					// Stops at the register map token. "#END_PROFILE" does not contain "#PROFILE",
+					// so the end token is collected like any other profile line.
 					break;		// escape when we hit the next register map
 				}
 				else // just a comment or data
