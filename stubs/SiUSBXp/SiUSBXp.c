@@ -25,7 +25,7 @@
 #define SI_INVALID_PARAMETER 0x06
 #define SI_GLOBAL_DATA_ERROR 0x0B
 #define SI_RX_READY 0x02
-#define MAX_HANDLES 16
+#define MAX_HANDLES 64
 #define NO_ACK 1
 
 #ifndef IMAGE_FILE
