@@ -72,7 +72,7 @@ Public Class RegViewMain
 
         table = New DataTable
         For i As Integer = 0 To colnames.Length - 1
-            table.Columns.Add(colnames(i))
+            table.Columns.Add(colnames(i)).DefaultValue = ""
         Next
 
         'set all cells to blank
