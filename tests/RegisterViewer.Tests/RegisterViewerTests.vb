@@ -1,0 +1,138 @@
+Imports System.Data
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports MCUInterface
+Imports RegisterViewer
+
+''' <summary>
+''' The Register Viewer's jobs on the board stand-in (libSiUSBXp.so, serial number EVB0001), through
+''' Operations and RegViewMain's own handlers where they run without a modal dialog.
+''' </summary>
+Public Class RegisterViewerTests
+    Private Const SERIAL As String = "EVB0001"
+    Private Const ANY As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+
+    Private Shared Function ReadRegister(ByVal i2cAddress As Integer, ByVal address As Byte) As Byte
+        Dim dut As New PrecisionClkLowLevel
+        dut.CommunicationMode = F32xMCUCommunication.CommunicationModeType.I2C
+        dut.I2C_ADDRESS = i2cAddress
+        Try
+            dut.Open(SERIAL)
+            dut.SetAddress(address)
+            Return dut.Read()
+        Finally
+            dut.Close()
+        End Try
+    End Function
+
+    Private Shared Sub WriteRegister(ByVal i2cAddress As Integer, ByVal address As Byte, ByVal data As Byte)
+        Dim dut As New PrecisionClkLowLevel
+        dut.CommunicationMode = F32xMCUCommunication.CommunicationModeType.I2C
+        dut.I2C_ADDRESS = i2cAddress
+        Try
+            dut.Open(SERIAL)
+            dut.SetAddress(address)
+            dut.Write(data)
+        Finally
+            dut.Close()
+        End Try
+    End Sub
+
+    Private Shared Function NewOperations(ByVal i2cAddress As Integer) As Operations
+        Dim ops As New Operations
+        ops.SetMCUID(SERIAL, -1, i2cAddress)
+        Return ops
+    End Function
+
+    Private Shared Function Run(ByVal form As RegViewMain, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return GetType(RegViewMain).GetMethod(name, ANY).Invoke(form, args)
+    End Function
+
+    Private Shared Function Field(ByVal form As RegViewMain, ByVal name As String) As Object
+        Return GetType(RegViewMain).GetField(name, ANY).GetValue(form)
+    End Function
+
+    <Fact>
+    Public Sub ReadAllShowsTheChosenDSPLLInHexAndDecimal()
+        WriteRegister(&H6B, 255, &HA7)
+        Using form As New RegViewMain
+            Run(form, "Main_Load", Nothing, EventArgs.Empty)
+            CType(GetType(RegViewMain).GetProperty("LoadFormTimer", ANY).GetValue(form), Timer).Stop()
+            ' As Select EVB leaves it with DSPLL A chosen; then DSPLL > D, Read All, Decimal.
+            CType(Field(form, "ops"), Operations).SetMCUID(SERIAL, -1, &H68)
+            GetType(RegViewMain).GetField("_validMcuID", ANY).SetValue(form, True)
+
+            Run(form, "ChangeI2CAddress", "D")
+            Run(form, "btnReadAll_Click", Nothing, EventArgs.Empty)
+            Dim table As DataTable = CType(Field(form, "table"), DataTable)
+            Assert.Equal("A7h", table.Rows(15)(31))
+            Assert.Equal("14h", table.Rows(0)(1))
+
+            CType(GetType(RegViewMain).GetProperty("rbDecimal", ANY).GetValue(form), RadioButton).Checked = True
+            Assert.Equal("167", table.Rows(15)(31))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SavedRegistersReadBackAndPrintInFourColumns()
+        Dim data() As Byte = NewOperations(&H68).ReadAllRegisters()
+        Dim file As String = Path.GetTempFileName()
+
+        Operations.ExportDataToTextFile(file, data, True)
+        Dim map As RegisterMap = DUTBase.GenericReadRegisterMapTextFile(file)
+        Assert.Equal(256, map.Count)
+        For i As Integer = 0 To 255
+            Assert.Equal(CByte(i), map.Address(i))
+            Assert.Equal(data(i), map.Register(i))
+        Next
+
+        ' The page is laid out in a file before it goes to the printer; no printer is reached here.
+        Environment.SetEnvironmentVariable("CUPS_SERVER", Path.Combine(Path.GetTempPath(), "no_cups_socket"))
+        Try
+            Operations.PrintFileToDefaultPrinter(file)
+        Catch ex As Exception
+        Finally
+            Environment.SetEnvironmentVariable("CUPS_SERVER", Nothing)
+        End Try
+        Dim page() As String = IO.File.ReadAllLines(Path.GetTempPath() & "temp_canbedeleted.txt")
+        Assert.Equal(65, page.Length)
+        Assert.StartsWith("  0,", page(1))
+        Assert.Matches("^ 63,.* 127,.* 191,.* 255,", page(64))
+    End Sub
+
+    <Fact>
+    Public Sub ResetAndICALReachTheRegisters()
+        Dim ops As Operations = NewOperations(&H69)
+        ops.ResetDevice()
+        Assert.Equal(&H80, ReadRegister(&H69, 136))
+        ops.ICAL()
+        Assert.Equal(&H40, ReadRegister(&H69, 136))
+
+        For i As Integer = 0 To 3
+            WriteRegister(&H68 + i, 136, 0)
+        Next
+        ops.ICALAll()
+        For i As Integer = 0 To 3
+            Assert.Equal(&H40, ReadRegister(&H68 + i, 136))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub QueryEVBInfoGivesFourLinesOrNotAvailable()
+        Dim ops As Operations = NewOperations(&H68)
+        Dim lines() As String = ops.QueryEVBInfo().Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal(4, lines.Length)
+        Assert.Equal("EVB Serial Number: " & SERIAL, lines(0))
+        Assert.StartsWith("MCU Firmware Version: ", lines(1))
+        Assert.DoesNotContain("not available", ops.QueryEVBInfo())
+
+        Environment.SetEnvironmentVariable("SIUSBXP_NO_BOARD", "1")
+        Try
+            lines = ops.QueryEVBInfo().Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+        Finally
+            Environment.SetEnvironmentVariable("SIUSBXP_NO_BOARD", Nothing)
+        End Try
+        Assert.All(lines, Sub(l) Assert.EndsWith(": not available", l))
+    End Sub
+End Class
