@@ -41,6 +41,7 @@ Public Class Glue
     Private hasRegisters As Boolean
     Public serialNumber As String
     Private evbType As EEPROM.EVBType
+    Private i2cAddress As Integer
 
     ''' <summary>
     ''' Creates a user or exception error message to the UI. Use CreatedStatusMessage to display a status message.
@@ -76,10 +77,25 @@ Public Class Glue
             Dim dut_evb As New Identifier
             Dim resetTable As RegisterMap = DUTBase.GenericReadRegisterMapTextFile(New StreamReader( _
                                                                 System.Reflection.Assembly.GetAssembly(dut_evb.GetType).GetManifestResourceStream("PrecisionClockEVB.5368_reset_regMap_all_5jun.txt")))
-            For index As Integer = 0 To resetTable.Count - 1
-                dut.WriteRegister(resetTable.Address(index), resetTable.Register(index))
-            Next
+            WriteMap(resetTable)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes each address and value of the map into dut, in the map's order.
+    ''' </summary>
+    Public Sub WriteMap(map As RegisterMap)
+        For index As Integer = 0 To map.Count - 1
+            dut.WriteRegister(map.Address(index), map.Register(index))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The I2C address of this DSPLL, used by dut and by the low-level reads.
+    ''' </summary>
+    Public Sub SetI2CAddress(address As Integer)
+        i2cAddress = address
+        dut.EnableI2C(True, CByte(address))
     End Sub
 
     ''' <summary>
@@ -242,7 +258,7 @@ Public Class Glue
     ''' <summary>
     ''' The CPLD is closed in Finally whether configuration succeeded or not.
     ''' </summary>
-    Public Function ConfigureCPLD() As Boolean
+    Public Function ConfigureCPLD(a2 As Byte) As Boolean
         Dim cpld As New CPLD
         Try
             cpld.Open(serialNumber)
@@ -254,6 +270,8 @@ Public Class Glue
             End If
             cpld.SetDigitalBits(4, 16)
             cpld.ClearDigitalBits(8, 16)
+            ' The DSPLLs' A2 address pin is CPLD register 8, bit 5.
+            If a2 = 0 Then cpld.ClearDigitalBits(8, 32) Else cpld.SetDigitalBits(8, 32)
             Return True
         Catch ex As Exception
             RaiseEvent CreatedErrorMsg("Cannot verify the connection with the EVB or the device.", ex)
@@ -332,16 +350,14 @@ Public Class Glue
         End Try
     End Function
 
-    Public Sub SetCSOutputEnableBits(enable As Boolean)
+    Public Sub SetCSOutputEnableBits(letter As String, enable As Boolean)
         Try
             If enable = True Then
-                WriteSettingPin("cs0_output_enable", CStr(1), True)
-                WriteSettingPin("cs1_output_enable", CStr(1), True)
+                WriteSettingPin("cs_output_enable_" & letter, CStr(1), True)
             Else
-                WriteSettingPin("cs0_output_enable", CStr(0), True)
-                WriteSettingPin("cs1_output_enable", CStr(0), True)
+                WriteSettingPin("cs_output_enable_" & letter, CStr(0), True)
             End If
-            ' Reached only when neither pin write threw; allowException True makes any failure
+            ' Reached only when the pin write did not throw; allowException True makes any failure
             ' propagate before this line.
             isAutoselManual = enable
         Catch ex As Exception
@@ -367,9 +383,12 @@ Public Class Glue
     End Sub
     ''' <summary>
     ''' The writes run in order, and later writes to the same pin register win. Register 1 is zeroed
-    ''' first, may be set per chip type, and is then overwritten again for wideband.
+    ''' first, may be set per chip type, and is then overwritten again for wideband unless
+    ''' disableOutputs keeps the OE pins at zero. Register chips also get rateReg in RATE, and free
+    ''' run keeps CKIN2 (XA-XB) on, as GetFreqPlanFromDevice does.
     ''' </summary>
-    Public Sub WritePinAndRegDefaults()
+    Public Sub WritePinAndRegDefaults(disableOutputs As Boolean, rateReg As Integer, useFreeRun As Boolean)
+        If useFreeRun And inputCount < 2 Then inputCount = 2
         dutPin.WriteRegister(1, 0) 'ctl0
         dutPin.WriteRegister(3, 0) 'ctl2
         dutPin.WriteRegister(5, 0) 'status 1
@@ -382,6 +401,7 @@ Public Class Glue
                 dut.WriteRegister(&H4, &H92)
             End If
             dut.WriteRegister(3, &H15)
+            dut.WriteSetting(PrecisionClockSettingType.RATE, Convert.ToUInt64(rateReg))
             If Me.CurrentChipType = ChipTypeOption.Si5327 Then
                 dutPin.WriteRegister(1, &HA0)
             End If
@@ -399,7 +419,7 @@ Public Class Glue
             Else
                 ' In the wideband branch this write replaces whatever the Si5327 or Si5328 branch
                 ' above put in pin register 1. Only in narrowband do those values survive.
-                dutPin.WriteRegister(1, &HF0)
+                If Not disableOutputs Then dutPin.WriteRegister(1, &HF0)
                 dutPin.WriteRegister(2, &HC0)
                 dutPin.WriteRegister(4, &H10)
             End If

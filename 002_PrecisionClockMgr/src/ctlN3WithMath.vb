@@ -37,6 +37,7 @@ Public Class ctlN3WithMath
 
     ' This tells USER in what mode this guy is operating.
     Private _ckinMode As CKINModeType
+    Private _si537xLetter As String
 
 #End Region
 
@@ -75,6 +76,19 @@ Public Class ctlN3WithMath
             ' It will trigger the event, but we don't know if the event will
             ' be triggered, and thus calculate the CKin Frequency?
             ChangeCkinFreq()
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The DSPLL letter (A to D) this divider belongs to, written into the "DSPLL " label.
+    ''' </summary>
+    Public Property Si537xLetter() As String
+        Get
+            Return _si537xLetter
+        End Get
+        Set(ByVal Value As String)
+            _si537xLetter = Value
+            lblInDSPLL.Text = "DSPLL " & Value
         End Set
     End Property
 

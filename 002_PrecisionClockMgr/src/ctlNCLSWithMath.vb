@@ -15,6 +15,7 @@ Public Class ctlNCLSWithMath
     Private _LS As Integer = 2
     Private _fout As Integer
     Private _mode As CKOUTModeType
+    Private _si537xLetter As String
 
     Public Property CKOUTMode() As CKOUTModeType
         Get
@@ -49,6 +50,19 @@ Public Class ctlNCLSWithMath
             ChangeCkoutFreq()
         End Set
 
+    End Property
+
+    ''' <summary>
+    ''' The DSPLL letter (A to D) this divider belongs to, written into the "DSPLL " label.
+    ''' </summary>
+    Public Property Si537xLetter() As String
+        Get
+            Return _si537xLetter
+        End Get
+        Set(ByVal Value As String)
+            _si537xLetter = Value
+            lblOutDSPLL.Text = "DSPLL " & Value
+        End Set
     End Property
 
     Public ReadOnly Property OutputClockFrequencyHz() As Long
