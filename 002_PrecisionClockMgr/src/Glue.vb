@@ -41,7 +41,7 @@ Public Class Glue
     Private hasRegisters As Boolean
     Public serialNumber As String
     Private evbType As EEPROM.EVBType
-    Private i2cAddress As Integer
+    Private i2cAddress As Integer = Identifier.I2C_ADDR_A
 
     ''' <summary>
     ''' Creates a user or exception error message to the UI. Use CreatedStatusMessage to display a status message.
@@ -66,7 +66,7 @@ Public Class Glue
         hasRegisters = False
 
         Select Case chipType
-            Case ChipTypeOption.Si5319, ChipTypeOption.Si5324, ChipTypeOption.Si5325, ChipTypeOption.Si5326, ChipTypeOption.Si5327, ChipTypeOption.Si5328, ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369
+            Case ChipTypeOption.Si5319, ChipTypeOption.Si5324, ChipTypeOption.Si5325, ChipTypeOption.Si5326, ChipTypeOption.Si5327, ChipTypeOption.Si5328, ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369, ChipTypeOption.Si5374, ChipTypeOption.Si5375, ChipTypeOption.Si5376
                 dut.Open(connect, chipType, serialNumber)
                 hasRegisters = True
         End Select
@@ -156,7 +156,7 @@ Public Class Glue
                     Return dut.IsNarrowband
                 Case ChipTypeOption.Si5365, ChipTypeOption.Si5366
                     Return dutPin.IsNarrowband
-                Case ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369
+                Case ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369, ChipTypeOption.Si5374, ChipTypeOption.Si5375, ChipTypeOption.Si5376
                     Return dut.IsNarrowband
             End Select
             Return False
@@ -176,7 +176,7 @@ Public Class Glue
                     Return dut.IsFsyncEnabled
                 Case ChipTypeOption.Si5365, ChipTypeOption.Si5366
                     Return dutPin.IsFsyncEnabled
-                Case ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369
+                Case ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369, ChipTypeOption.Si5374, ChipTypeOption.Si5375, ChipTypeOption.Si5376
                     Return dut.IsFsyncEnabled
             End Select
             Return False
@@ -224,7 +224,7 @@ Public Class Glue
             ' leaves it False, which reports a mismatch.
             finishState = chipType = ChipTypeOption.Si5316 Or chipType = ChipTypeOption.Si5322 Or chipType = ChipTypeOption.Si5323 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326
         ElseIf evbType = EEPROM.EVBType.Si5368OMO Then
-            finishState = chipType = ChipTypeOption.Si5365 Or chipType = ChipTypeOption.Si5366 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368
+            finishState = chipType = ChipTypeOption.Si5365 Or chipType = ChipTypeOption.Si5366 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5375 Or chipType = ChipTypeOption.Si5376
         ElseIf evbType = EEPROM.EVBType.Si5316Leapfrog Then
             finishState = chipType = ChipTypeOption.Si5316
         ElseIf evbType = EEPROM.EVBType.Si5319Leapfrog Then
@@ -263,7 +263,7 @@ Public Class Glue
         Try
             cpld.Open(serialNumber)
             ' This list names the same chip types that Open treats as having registers.
-            If chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5327 Or chipType = ChipTypeOption.Si5328 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5324 Or chipType = ChipTypeOption.Si5369 Then
+            If chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5327 Or chipType = ChipTypeOption.Si5328 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5324 Or chipType = ChipTypeOption.Si5369 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5375 Or chipType = ChipTypeOption.Si5376 Then
                 cpld.SetDigitalBits(2, 192)
             Else
                 cpld.ClearDigitalBits(2, 192)
@@ -292,6 +292,8 @@ Public Class Glue
         Dim init0 As Integer = 0
 
         Dim lowLevel As New PrecisionClkLowLevel()
+        lowLevel.CommunicationMode = F32xMCUCommunication.CommunicationModeType.I2C
+        lowLevel.I2C_ADDRESS = i2cAddress
         Try
             lowLevel.Open(serialNumber)
 
@@ -335,6 +337,8 @@ Public Class Glue
         ' 132 through the auto-incrementing read that starts at the address set below.
         Dim regs(4) As Byte
         Dim lowLevel As New PrecisionClkLowLevel()
+        lowLevel.CommunicationMode = F32xMCUCommunication.CommunicationModeType.I2C
+        lowLevel.I2C_ADDRESS = i2cAddress
         Try
             lowLevel.Open(serialNumber)
             lowLevel.SetAddress(128)
@@ -514,13 +518,13 @@ Public Class Glue
         End Try
     End Sub
     ''' <summary>
-    ''' Registers are written only for Si5325, Si5326, Si5367, Si5368 and Si5319; every other chip
+    ''' Registers are written only for Si5325, Si5326, Si5367, Si5368, Si5319 and Si5374-6; every other chip
     ''' type gets pin writes only.
     ''' </summary>
     Public Sub WriteAllSettings()
         dutPin.WriteAllPins()
 
-        If chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5319 Then
+        If chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5375 Or chipType = ChipTypeOption.Si5376 Then
             dut.WriteAllRegisters()
         End If
     End Sub
@@ -696,17 +700,17 @@ Public Class Glue
     End Function
     ''' <summary>
     ''' Rows are written in reverse, so the item at Count - 1 comes first. Units depend on chip
-    ''' type: kHz with 2 decimals for Si5319, 5325, 5326, 5367 and 5368; Hz with 0 decimals for
-    ''' Si5324, 5327 and 5369; Hz with 3 decimals for Si5328. Every other chip prints the BWSEL pin
+    ''' type: kHz with 2 decimals for Si5319, 5325, 5326, 5367, 5368 and 5375; Hz with 0 decimals for
+    ''' Si5324, 5327, 5369, 5374 and 5376; Hz with 3 decimals for Si5328. Every other chip prints the BWSEL pin
     ''' string. For example, an f3db of 4100 Hz prints "4.10" in the kHz branch.
     ''' </summary>
     Public Shared Function CreateLoopBWAnswer(chipType As ChipTypeOption, values As LoopBandwidthValues) As String
         Dim ans As String = "Available Loop Bandwidths using BWSEL (kHz)" & vbCrLf
-        If chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Then
+        If chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5375 Then
             For row As Integer = values.Count - 1 To 0 Step -1
                 ans &= "  " & (values.Getf3dbItem(row) / 1000).ToString("f2") & " (BWSEL_REG = " & values.GetkItem(row).ToString & ")" & vbCrLf
             Next
-        ElseIf chipType = ChipTypeOption.Si5324 Or chipType = ChipTypeOption.Si5327 Or chipType = ChipTypeOption.Si5369 Then
+        ElseIf chipType = ChipTypeOption.Si5324 Or chipType = ChipTypeOption.Si5327 Or chipType = ChipTypeOption.Si5369 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5376 Then
             ' Assigns rather than appends, replacing the kHz header with the Hz one.
             ans = "Available Loop Bandwidths using BWSEL (Hz)" & vbCrLf
             For row As Integer = values.Count - 1 To 0 Step -1
