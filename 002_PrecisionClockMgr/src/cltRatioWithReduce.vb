@@ -139,6 +139,7 @@ Public Class cltRatioWithReduce
         ' Stored in hertz, while the up-downs show megahertz.
         _outputValue = foutl
         _inputValue = finl
+        RaiseEvent ChangedOutputFrequencyValue()
 
     End Sub
 
@@ -151,6 +152,7 @@ Public Class cltRatioWithReduce
 
         ' NumericUpDown throws if this value falls outside nudFout's Minimum and Maximum.
         nudFout.Value = CType((_outputValue / 1000000.0).ToString("f8"), Decimal)
+        RaiseEvent ChangedOutputFrequencyValue()
 
     End Sub
 

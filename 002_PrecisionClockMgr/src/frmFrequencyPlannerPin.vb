@@ -147,8 +147,8 @@ Public Class frmFrequencyPlannerPin
 
         lbxInputFreqs.Items.Clear()
         For i As Integer = 0 To _inputFreqList.Count - 1
-            ' Values are held in Hz and shown in MHz, for example 19440000 becomes 19.44.
-            lbxInputFreqs.Items.Add(CLng(_inputFreqList(i)) / 1000000).ToString("f6")
+            ' Values are held in Hz and shown in MHz, for example 19440000 becomes 19.440000.
+            lbxInputFreqs.Items.Add((CLng(_inputFreqList(i)) / 1000000).ToString("f6"))
         Next
         ' This assumes GetInputFreqs returned at least one entry. Setting index 0 on an empty list
         ' throws.
@@ -170,8 +170,7 @@ Public Class frmFrequencyPlannerPin
 
         lbxOutputFreqs.Items.Clear()
         For i As Integer = 0 To _freqPlans.Count - 1
-            sIndex = lbxOutputFreqs.Items.Add(CType(_freqPlans(i), FrequencyPlanValuesPin).fout / 1000000)
-            sIndex.ToString("f6")
+            sIndex = lbxOutputFreqs.Items.Add((CType(_freqPlans(i), FrequencyPlanValuesPin).fout / 1000000).ToString("f6"))
         Next
         ' Same assumption as the input list: an empty plan list makes this line throw.
         lbxOutputFreqs.SelectedIndex = 0
