@@ -87,11 +87,6 @@ namespace FrequencyPlanner
 			_isOutputList = isOutputList;
 		}
 
-		public bool IsOutputList
-		{
-			get { return _isOutputList; }
-		}
-
 		public void SetRatio(int index, Ratio r)
 		{
 			_ratios[index] = r;
