@@ -16,16 +16,29 @@ namespace MCUInterface.Tests
 			return dut;
 		}
 
-		[Fact]
-		public void SettingSpanningTwoRegistersIsWrittenAndReadBack()
+		[Theory]
+		[InlineData(false)]
+		[InlineData(true)]	// on the stand-in board, DSPLL D (I2C 0x6B), read back by a second device object
+		public void SettingSpanningTwoRegistersIsWrittenAndReadBack(bool onBoard)
 		{
-			PrecisionClk dut = OpenDut();
+			PrecisionClk dut = new PrecisionClk();
+			dut.Open(onBoard, ChipTypeOption.Si5375, "EVB0001");
+			dut.EnableI2C(true, 0x6B);
+			ulong flatValid = dut.ReadSetting(PrecisionClockSettingType.FLAT_VALID);
 
 			dut.WriteSetting(PrecisionClockSettingType.FLAT, 0x1234);
 
-			Assert.Equal(0x1234UL, dut.ReadSetting(PrecisionClockSettingType.FLAT));
-			Assert.Equal(0x92, dut.ReadInMemoryRegister(17));	// FLAT_VALID (bit 7) kept
-			Assert.Equal(0x34, dut.ReadInMemoryRegister(18));
+			PrecisionClk check = dut;
+			if (onBoard)
+			{
+				check = new PrecisionClk();
+				check.EnableI2C(true, 0x6B);
+				check.Open(true, ChipTypeOption.Si5375, "EVB0001");
+			}
+			Assert.Equal(0x1234UL, check.ReadSetting(PrecisionClockSettingType.FLAT));
+			Assert.Equal(flatValid, check.ReadSetting(PrecisionClockSettingType.FLAT_VALID));
+			Assert.Equal(0x12, check.ReadInMemoryRegister(17) & 0x7F);
+			Assert.Equal(0x34, check.ReadInMemoryRegister(18));
 		}
 
 		[Theory]
