@@ -7,14 +7,14 @@ Public Class ctlRegisterMap
     Dim tablePin As DataTable
 
     ''' <summary>
-    ''' Only these three chip types rebuild the table. For any other type the table is left as it
+    ''' Only these chip types rebuild the table. For any other type the table is left as it
     ''' was.
     ''' </summary>
     Public Sub SetUpTheTables()
         Dim partHasSetting As Boolean
 
         Select Case frmMain._glue(frmMain._curr).CurrentChipType
-            Case ChipTypeOption.Si5339, ChipTypeOption.Si5335, ChipTypeOption.Si5338
+            Case ChipTypeOption.Si5339, ChipTypeOption.Si5335, ChipTypeOption.Si5338, ChipTypeOption.Si5374, ChipTypeOption.Si5375, ChipTypeOption.Si5376
                 partHasSetting = True
             Case Else
                 partHasSetting = False

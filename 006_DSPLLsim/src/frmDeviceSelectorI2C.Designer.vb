@@ -89,6 +89,7 @@ Partial Class frmDeviceSelectorI2C
         Me.rbSi5326.Name = "rbSi5326"
         Me.rbSi5326.Size = New System.Drawing.Size(152, 24)
         Me.rbSi5326.TabIndex = 7
+        Me.rbSi5326.Text = "Si5376"
         '
         'PictureBox1
         '
@@ -106,6 +107,7 @@ Partial Class frmDeviceSelectorI2C
         Me.rbSi5319.Name = "rbSi5319"
         Me.rbSi5319.Size = New System.Drawing.Size(152, 32)
         Me.rbSi5319.TabIndex = 10
+        Me.rbSi5319.Text = "Si5375"
         '
         'rbSi5324
         '
@@ -116,6 +118,7 @@ Partial Class frmDeviceSelectorI2C
         Me.rbSi5324.Size = New System.Drawing.Size(152, 32)
         Me.rbSi5324.TabIndex = 11
         Me.rbSi5324.TabStop = True
+        Me.rbSi5324.Text = "Si5374"
         '
         'btnOk
         '

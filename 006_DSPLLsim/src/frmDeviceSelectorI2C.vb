@@ -32,11 +32,11 @@ Public Class frmDeviceSelectorI2C
     Public ReadOnly Property ChipType() As PrecisionClock.ChipTypeOption
         Get
             If rbSi5326.Checked Then
-                Return PrecisionClock.ChipTypeOption.Si5326
+                Return PrecisionClock.ChipTypeOption.Si5376
             ElseIf rbSi5319.Checked Then
-                Return PrecisionClock.ChipTypeOption.Si5319
+                Return PrecisionClock.ChipTypeOption.Si5375
             ElseIf rbSi5324.Checked Then
-                Return PrecisionClock.ChipTypeOption.Si5324
+                Return PrecisionClock.ChipTypeOption.Si5374
             End If
             ' Nothing on an enum gives its zero value, not a null reference.
             Return Nothing

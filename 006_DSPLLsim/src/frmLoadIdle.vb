@@ -41,7 +41,7 @@ Public Class frmLoadIdle
         parser = New MCUInterface.ClockFileReader
         Try
             'Parse idles file into an array of register maps
-            If _chipType = PrecisionClock.ChipTypeOption.a5374DSPLL_on_a5374EVB_or_a5376DSPLL_on_a5376EVB Then
+            If _chipType = PrecisionClock.ChipTypeOption.Si5374 Or _chipType = PrecisionClock.ChipTypeOption.Si5376 Then
                 objRegMapSet = parser.ParseMultipleRegMapSections(New IO.StreamReader(System.Reflection.Assembly.GetAssembly(New frmMsgBox().GetType).GetManifestResourceStream("DSPLLsim.Si5374_idles.txt")))
             Else
                 objRegMapSet = parser.ParseMultipleRegMapSections(New IO.StreamReader(System.Reflection.Assembly.GetAssembly(New frmMsgBox().GetType).GetManifestResourceStream("DSPLLsim.Si5375_idles.txt")))

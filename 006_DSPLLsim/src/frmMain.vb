@@ -106,6 +106,59 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
+    ''' Sets the program going: one glue per DSPLL (A to D) with its events shown on this form, the
+    ''' tab layout, and Timer1, whose first tick runs the start sequence once the form is shown.
+    ''' </summary>
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim deviceNumber As Integer
+
+        Me.Text = TITLE
+
+        ' files such as the help and the log file are found next to the program
+        WORKING_DIRECTORY = Application.StartupPath & "\"
+        StatusLogFile.SetLogFileName(WORKING_DIRECTORY & LOG_FILE)
+
+        ' controls are laid out to fill their tab page
+        CTL_POINT = New Point(0, 0)
+        CTL_TAB_SIZE = tpGeneral.Size
+        ANCHOR_FORMAT = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
+
+        ToolTip = New System.Windows.Forms.ToolTip(components)
+        _controls = New SettingControlCollection
+        fSelect = New frmDeviceSelectorI2C
+
+        CtlRegisterMap = New ctlRegisterMap
+        With CtlRegisterMap
+            .Anchor = ANCHOR_FORMAT
+            .Location = CTL_POINT
+            .Name = "CtlRegisterMap"
+            .Size = CTL_TAB_SIZE
+        End With
+        tpRegisterMap.Controls.Add(CtlRegisterMap)
+
+        ' create the glue for DSPLL A to D
+        ReDim _glue(3)
+        ReDim _glueGetsPlan(3)
+        ReDim _inexactOrFreeRunStrings(3)
+
+        For deviceNumber = 0 To 3
+            _glue(deviceNumber) = New Glue
+            AddHandler _glue(deviceNumber).UpdatedSetting, AddressOf UpdateOperationStatus
+            AddHandler _glue(deviceNumber).UpdatedSetting, AddressOf CtlRegisterMap.UpdateSetting
+            AddHandler _glue(deviceNumber).UpdatedSettingPin, AddressOf UpdateOperationStatusString
+            AddHandler _glue(deviceNumber).CreatedStatusMsg, AddressOf WriteStatusMsg
+            AddHandler _glue(deviceNumber).CreatedErrorMsg, AddressOf MakeMsgBox
+        Next
+
+        ' the device menus wait for a plan
+        ResetProgram()
+
+        ' start up the program
+        Timer1.Interval = 10
+        Timer1.Start()
+    End Sub
+
+    ''' <summary>
     ''' Ignored until a connection attempt has finished. On a load failure _curr is put back to the
     ''' previous device, even if reloading that device also fails.
     ''' </summary>
@@ -131,7 +184,7 @@ Public Class frmMain
                 _curr = oldCurr
                 LoadPlanInGui()
             Catch ex2 As Exception
-                MakeMsgBox("Cannot load the previous configuration for device " & GetLetter(newCurr), ex2)
+                MakeMsgBox("Cannot load the previous configuration for device " & GetLetter(oldCurr), ex2)
             End Try
         End Try
     End Sub
@@ -456,7 +509,7 @@ Public Class frmMain
         sbpConnectionStatus.Text = DISCONNECT
         Me.Text = TITLE
 
-        Dim EVBCheckStatus As Glue.EVBStatusType = Glue.EVBStatusType.NotOn
+        Dim EVBCheckStatus As Glue.EVBStatusType = Glue.EVBStatusType.DUTPwrIsOff
 
         ' set the system up for the Apollo EVB
         _curr = 0
@@ -490,12 +543,12 @@ Public Class frmMain
         If fSelect.ConnectOptionResult = frmDeviceSelectorI2C.DialogOptionsType.Connect Then
             ' check for an update in the EVB connectivity
             Do
-                ' Retries until the board reports a state other than NotOn or NotConnected, or the
-                ' user answers No.
+                ' Retries until the board reports a state other than DUTPwrIsOff or
+                ' CannotCommunicateWithEVB, or the user answers No.
                 EVBCheckStatus = _glue(_curr).CheckEVBConnectivity(fSelect.SerialNumber)
-                If EVBCheckStatus = Glue.EVBStatusType.NotOn Then
+                If EVBCheckStatus = Glue.EVBStatusType.DUTPwrIsOff Then
                     If MsgBox("Please turn on the DUT VDD with the external power supply and click Yes to retest. Click No to ignore this.", MsgBoxStyle.YesNo, TITLE) = MsgBoxResult.No Then Exit Do
-                ElseIf EVBCheckStatus = Glue.EVBStatusType.NotConnected Then
+                ElseIf EVBCheckStatus = Glue.EVBStatusType.CannotCommunicateWithEVB Then
                     If MsgBox("Please check EVB connection to the PC and click OK to retest. Click No to ignore", MsgBoxStyle.YesNo, TITLE) = MsgBoxResult.No Then Exit Do
                 Else
                     Exit Do
@@ -503,18 +556,18 @@ Public Class frmMain
             Loop
 
             ' check to see if it worked
-            If EVBCheckStatus = Glue.EVBStatusType.NotConnected Then
-                ' Only NotConnected aborts here. Answering No while the status is NotOn still goes
-                ' on to CPLD configuration.
+            If EVBCheckStatus = Glue.EVBStatusType.CannotCommunicateWithEVB Then
+                ' Only CannotCommunicateWithEVB aborts here. Answering No while the status is
+                ' DUTPwrIsOff still goes on to CPLD configuration.
                 Return False
-            ElseIf EVBCheckStatus = Glue.EVBStatusType.EVBMismatch Then
+            ElseIf EVBCheckStatus = Glue.EVBStatusType.EVBTypeDoesNotMatchUserChipType Then
                 If MsgBox("The EVB you are attempting to use does not match the chip type you selected." & vbCrLf & _
                        "EVB Type = " & _glue(_curr).CurrentEVBType.ToString & _
                        vbCrLf & "Chip Type = " & GetApolloChip(_glue(_curr).CurrentChipType).ToString & vbCrLf & _
                        "Would you like to continue anyway?", MsgBoxStyle.YesNo, TITLE) = MsgBoxResult.No Then
                     Return False
                 End If
-            ElseIf EVBCheckStatus = Glue.EVBStatusType.EVBunknown Then
+            ElseIf EVBCheckStatus = Glue.EVBStatusType.EVBInfoNotAvailable Then
                 MsgBox("The EVB you are attempting to use does not have its " & vbCrLf & _
                        "type stored in the EEPROM/CPLD, but it is still usable. " & _
                        "current type = " & _glue(_curr).CurrentEVBType.ToString & vbCrLf & _
