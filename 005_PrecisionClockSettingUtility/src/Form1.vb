@@ -437,8 +437,8 @@ Public Class Form1
                 Else
                     fm = New PrecisionClock.SettingsFileManager(SaveFileDialog.FileName, chipType, dutPin)
                 End If
-                ' Me.letter comes from the connect dialog. The DSPLL radio buttons do not change
-                ' it.
+                ' Me.letter is the DSPLL chosen last, in the connect dialog or with the DSPLL radio
+                ' buttons.
                 fm.Save2(Me.letter, "")
                 MakeStatusMessage(False, "The file save is completed")
             Catch ex As Exception
@@ -532,8 +532,8 @@ Public Class Form1
 
     Private Sub mnuResetPin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuResetPin.Click
         Try
-            ' The pin name is built from the letter chosen in the connect dialog. The line is held
-            ' low for 100 ms before it is released.
+            ' The pin name is built from the DSPLL letter chosen last. The line is held low for
+            ' 100 ms before it is released.
             dutPin.SetPin("rstb_" & Me.letter, "0")
             System.Threading.Thread.Sleep(100)
             dutPin.SetPin("rstb_" & Me.letter, "1")
@@ -617,7 +617,7 @@ Public Class Form1
         RemoveHandler ctlSettingReg.CtlSelectedIndexChanged, AddressOf cbxSetting_SelectedIndexChanged
         Dim frm As New frmOpenDeviceI2C
         frm.ShowDialog()
-        ' Me.letter is set only here.
+        ' Me.letter is set here and by ChangeI2CAddress.
         Me.letter = frm.ChipLetter
         If frm.ConnectOptionResult = frmOpenDeviceI2C.DialogOptionsType.Connect Or frm.ConnectOptionResult = frmOpenDeviceI2C.DialogOptionsType.Disconnect Then
             chipType = frm.ChipType
@@ -733,8 +733,7 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Always attaches both setting handlers. A caller that has not first removed them leaves the
-    ''' option handler attached twice.
+    ''' Always attaches both setting handlers, once each: any earlier attachment is removed first.
     ''' </summary>
     Private Sub GoOnline(ByVal online As Boolean)
         If online = True Then
@@ -758,6 +757,8 @@ Public Class Form1
             Me.Text = "Si537x Setting Utility - " & PrecisionClockEVB.Identifier.GetApolloString(chipType)
             gbxDSPLL.Enabled = False
         End If
+        RemoveHandler ctlSettingReg.CtlSelectedIndexChanged, AddressOf cbxSetting_SelectedIndexChanged
+        RemoveHandler ctlSettingAlpha.CtlSelectedIndexChanged, AddressOf cbxSetting_SelectedIndexChanged
         AddHandler ctlSettingReg.CtlSelectedIndexChanged, AddressOf cbxSetting_SelectedIndexChanged
         AddHandler ctlSettingAlpha.CtlSelectedIndexChanged, AddressOf cbxSetting_SelectedIndexChanged
     End Sub
@@ -811,6 +812,7 @@ Public Class Form1
         If dut Is Nothing Then
             Exit Sub
         End If
+        Me.letter = letter
         Dim addr As Byte = PrecisionClockEVB.Identifier.GetI2CAddress(letter, True)
         Me.Text = "Si537x Setting Utility - " & PrecisionClockEVB.Identifier.GetApolloString(dut.ChipType) & " - " & dut.SerialNumber & " - I2C Address: 0x" & addr.ToString("X") & " - DSPLL: " & letter
         ' Keeps the current connected state, chip type and serial number. Only the I2C address

@@ -141,8 +141,8 @@ Public Class frmLoadFile
             For i = 0 To dllArray.Length - 1
                 dllArray(i) = New PrecisionClock.PrecisionClk
                 dllArray(i).Open(True, _chipType, _serialNumber)
-                'set DLL5 to be addr C0 and DLL2 to be addr C4; by default, all DLLs default to C0 to comm with EVB
-                dllArray(i).EnableI2C(True, PrecisionClockEVB.Identifier.I2C_ADDR_A)     'or use I2C_ADDR_B to talk to DLL2
+                'DSPLL i sits at I2C address base + i, for example base 0x68 gives 0x68 to 0x6B
+                dllArray(i).EnableI2C(True, CByte(_i2cAddrBase + i))
                 dllArray(i).ReadAllRegisters()
                 pinArray(i) = New PrecisionClock.PrecisionClkPin
                 pinArray(i).Open(True, _chipType, _serialNumber)
