@@ -72,7 +72,7 @@ Public Class RegViewMain
 
         table = New DataTable
         For i As Integer = 0 To colnames.Length - 1
-            table.Columns.Add(colnames(i))
+            table.Columns.Add(colnames(i)).DefaultValue = ""
         Next
 
         'set all cells to blank
@@ -91,6 +91,7 @@ Public Class RegViewMain
             Next
             count += 1
         Next
+        dgMap.DataSource = table
 
         mnuDSPLL.Visible = True
         ' Visible but disabled until an I2C device is selected.
@@ -368,8 +369,8 @@ Public Class RegViewMain
         Try
             ' The print path exports to a fixed file, prints it, and overwrites the same file on
             ' every print.
-            Operations.ExportDataToTextFile("c:\exported_canbedeleted.txt", data, rbHex.Checked)
-            Operations.PrintFileToDefaultPrinter("c:\exported_canbedeleted.txt")
+            Operations.ExportDataToTextFile(IO.Path.GetTempPath & "exported_canbedeleted.txt", data, rbHex.Checked)
+            Operations.PrintFileToDefaultPrinter(IO.Path.GetTempPath & "exported_canbedeleted.txt")
             WriteStatus("Printing complete")
         Catch ex As Exception
             MsgBox("Printing the data to the text file failed possibly. Details: " & ex.Message, MsgBoxStyle.Exclamation, Me.Text)
