@@ -41,6 +41,7 @@ Public Class Glue
     Private hasRegisters As Boolean
     Public serialNumber As String
     Private evbType As EEPROM.EVBType
+    Private i2cAddress As Integer = Identifier.I2C_ADDR_A
 
     ''' <summary>
     ''' Creates a user or exception error message to the UI. Use CreatedStatusMessage to display a status message.
@@ -65,7 +66,7 @@ Public Class Glue
         hasRegisters = False
 
         Select Case chipType
-            Case ChipTypeOption.Si5319, ChipTypeOption.Si5324, ChipTypeOption.Si5325, ChipTypeOption.Si5326, ChipTypeOption.Si5327, ChipTypeOption.Si5328, ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369
+            Case ChipTypeOption.Si5319, ChipTypeOption.Si5324, ChipTypeOption.Si5325, ChipTypeOption.Si5326, ChipTypeOption.Si5327, ChipTypeOption.Si5328, ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369, ChipTypeOption.Si5374, ChipTypeOption.Si5375, ChipTypeOption.Si5376
                 dut.Open(connect, chipType, serialNumber)
                 hasRegisters = True
         End Select
@@ -76,10 +77,25 @@ Public Class Glue
             Dim dut_evb As New Identifier
             Dim resetTable As RegisterMap = DUTBase.GenericReadRegisterMapTextFile(New StreamReader( _
                                                                 System.Reflection.Assembly.GetAssembly(dut_evb.GetType).GetManifestResourceStream("PrecisionClockEVB.5368_reset_regMap_all_5jun.txt")))
-            For index As Integer = 0 To resetTable.Count - 1
-                dut.WriteRegister(resetTable.Address(index), resetTable.Register(index))
-            Next
+            WriteMap(resetTable)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes each address and value of the map into dut, in the map's order.
+    ''' </summary>
+    Public Sub WriteMap(map As RegisterMap)
+        For index As Integer = 0 To map.Count - 1
+            dut.WriteRegister(map.Address(index), map.Register(index))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The I2C address of this DSPLL, used by dut and by the low-level reads.
+    ''' </summary>
+    Public Sub SetI2CAddress(address As Integer)
+        i2cAddress = address
+        dut.EnableI2C(True, CByte(address))
     End Sub
 
     ''' <summary>
@@ -140,7 +156,7 @@ Public Class Glue
                     Return dut.IsNarrowband
                 Case ChipTypeOption.Si5365, ChipTypeOption.Si5366
                     Return dutPin.IsNarrowband
-                Case ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369
+                Case ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369, ChipTypeOption.Si5374, ChipTypeOption.Si5375, ChipTypeOption.Si5376
                     Return dut.IsNarrowband
             End Select
             Return False
@@ -160,7 +176,7 @@ Public Class Glue
                     Return dut.IsFsyncEnabled
                 Case ChipTypeOption.Si5365, ChipTypeOption.Si5366
                     Return dutPin.IsFsyncEnabled
-                Case ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369
+                Case ChipTypeOption.Si5367, ChipTypeOption.Si5368, ChipTypeOption.Si5369, ChipTypeOption.Si5374, ChipTypeOption.Si5375, ChipTypeOption.Si5376
                     Return dut.IsFsyncEnabled
             End Select
             Return False
@@ -208,7 +224,7 @@ Public Class Glue
             ' leaves it False, which reports a mismatch.
             finishState = chipType = ChipTypeOption.Si5316 Or chipType = ChipTypeOption.Si5322 Or chipType = ChipTypeOption.Si5323 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326
         ElseIf evbType = EEPROM.EVBType.Si5368OMO Then
-            finishState = chipType = ChipTypeOption.Si5365 Or chipType = ChipTypeOption.Si5366 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368
+            finishState = chipType = ChipTypeOption.Si5365 Or chipType = ChipTypeOption.Si5366 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5375 Or chipType = ChipTypeOption.Si5376
         ElseIf evbType = EEPROM.EVBType.Si5316Leapfrog Then
             finishState = chipType = ChipTypeOption.Si5316
         ElseIf evbType = EEPROM.EVBType.Si5319Leapfrog Then
@@ -242,18 +258,20 @@ Public Class Glue
     ''' <summary>
     ''' The CPLD is closed in Finally whether configuration succeeded or not.
     ''' </summary>
-    Public Function ConfigureCPLD() As Boolean
+    Public Function ConfigureCPLD(a2 As Byte) As Boolean
         Dim cpld As New CPLD
         Try
             cpld.Open(serialNumber)
             ' This list names the same chip types that Open treats as having registers.
-            If chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5327 Or chipType = ChipTypeOption.Si5328 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5324 Or chipType = ChipTypeOption.Si5369 Then
+            If chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5327 Or chipType = ChipTypeOption.Si5328 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5324 Or chipType = ChipTypeOption.Si5369 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5375 Or chipType = ChipTypeOption.Si5376 Then
                 cpld.SetDigitalBits(2, 192)
             Else
                 cpld.ClearDigitalBits(2, 192)
             End If
             cpld.SetDigitalBits(4, 16)
             cpld.ClearDigitalBits(8, 16)
+            ' The DSPLLs' A2 address pin is CPLD register 8, bit 5.
+            If a2 = 0 Then cpld.ClearDigitalBits(8, 32) Else cpld.SetDigitalBits(8, 32)
             Return True
         Catch ex As Exception
             RaiseEvent CreatedErrorMsg("Cannot verify the connection with the EVB or the device.", ex)
@@ -274,6 +292,8 @@ Public Class Glue
         Dim init0 As Integer = 0
 
         Dim lowLevel As New PrecisionClkLowLevel()
+        lowLevel.CommunicationMode = F32xMCUCommunication.CommunicationModeType.I2C
+        lowLevel.I2C_ADDRESS = i2cAddress
         Try
             lowLevel.Open(serialNumber)
 
@@ -317,6 +337,8 @@ Public Class Glue
         ' 132 through the auto-incrementing read that starts at the address set below.
         Dim regs(4) As Byte
         Dim lowLevel As New PrecisionClkLowLevel()
+        lowLevel.CommunicationMode = F32xMCUCommunication.CommunicationModeType.I2C
+        lowLevel.I2C_ADDRESS = i2cAddress
         Try
             lowLevel.Open(serialNumber)
             lowLevel.SetAddress(128)
@@ -332,16 +354,14 @@ Public Class Glue
         End Try
     End Function
 
-    Public Sub SetCSOutputEnableBits(enable As Boolean)
+    Public Sub SetCSOutputEnableBits(letter As String, enable As Boolean)
         Try
             If enable = True Then
-                WriteSettingPin("cs0_output_enable", CStr(1), True)
-                WriteSettingPin("cs1_output_enable", CStr(1), True)
+                WriteSettingPin("cs_output_enable_" & letter, CStr(1), True)
             Else
-                WriteSettingPin("cs0_output_enable", CStr(0), True)
-                WriteSettingPin("cs1_output_enable", CStr(0), True)
+                WriteSettingPin("cs_output_enable_" & letter, CStr(0), True)
             End If
-            ' Reached only when neither pin write threw; allowException True makes any failure
+            ' Reached only when the pin write did not throw; allowException True makes any failure
             ' propagate before this line.
             isAutoselManual = enable
         Catch ex As Exception
@@ -367,9 +387,12 @@ Public Class Glue
     End Sub
     ''' <summary>
     ''' The writes run in order, and later writes to the same pin register win. Register 1 is zeroed
-    ''' first, may be set per chip type, and is then overwritten again for wideband.
+    ''' first, may be set per chip type, and is then overwritten again for wideband unless
+    ''' disableOutputs keeps the OE pins at zero. Register chips also get rateReg in RATE, and free
+    ''' run keeps CKIN2 (XA-XB) on, as GetFreqPlanFromDevice does.
     ''' </summary>
-    Public Sub WritePinAndRegDefaults()
+    Public Sub WritePinAndRegDefaults(disableOutputs As Boolean, rateReg As Integer, useFreeRun As Boolean)
+        If useFreeRun And inputCount < 2 Then inputCount = 2
         dutPin.WriteRegister(1, 0) 'ctl0
         dutPin.WriteRegister(3, 0) 'ctl2
         dutPin.WriteRegister(5, 0) 'status 1
@@ -382,6 +405,7 @@ Public Class Glue
                 dut.WriteRegister(&H4, &H92)
             End If
             dut.WriteRegister(3, &H15)
+            dut.WriteSetting(PrecisionClockSettingType.RATE, Convert.ToUInt64(rateReg))
             If Me.CurrentChipType = ChipTypeOption.Si5327 Then
                 dutPin.WriteRegister(1, &HA0)
             End If
@@ -399,7 +423,7 @@ Public Class Glue
             Else
                 ' In the wideband branch this write replaces whatever the Si5327 or Si5328 branch
                 ' above put in pin register 1. Only in narrowband do those values survive.
-                dutPin.WriteRegister(1, &HF0)
+                If Not disableOutputs Then dutPin.WriteRegister(1, &HF0)
                 dutPin.WriteRegister(2, &HC0)
                 dutPin.WriteRegister(4, &H10)
             End If
@@ -494,13 +518,13 @@ Public Class Glue
         End Try
     End Sub
     ''' <summary>
-    ''' Registers are written only for Si5325, Si5326, Si5367, Si5368 and Si5319; every other chip
+    ''' Registers are written only for Si5325, Si5326, Si5367, Si5368, Si5319 and Si5374-6; every other chip
     ''' type gets pin writes only.
     ''' </summary>
     Public Sub WriteAllSettings()
         dutPin.WriteAllPins()
 
-        If chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5319 Then
+        If chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5375 Or chipType = ChipTypeOption.Si5376 Then
             dut.WriteAllRegisters()
         End If
     End Sub
@@ -676,17 +700,17 @@ Public Class Glue
     End Function
     ''' <summary>
     ''' Rows are written in reverse, so the item at Count - 1 comes first. Units depend on chip
-    ''' type: kHz with 2 decimals for Si5319, 5325, 5326, 5367 and 5368; Hz with 0 decimals for
-    ''' Si5324, 5327 and 5369; Hz with 3 decimals for Si5328. Every other chip prints the BWSEL pin
+    ''' type: kHz with 2 decimals for Si5319, 5325, 5326, 5367, 5368 and 5375; Hz with 0 decimals for
+    ''' Si5324, 5327, 5369, 5374 and 5376; Hz with 3 decimals for Si5328. Every other chip prints the BWSEL pin
     ''' string. For example, an f3db of 4100 Hz prints "4.10" in the kHz branch.
     ''' </summary>
     Public Shared Function CreateLoopBWAnswer(chipType As ChipTypeOption, values As LoopBandwidthValues) As String
         Dim ans As String = "Available Loop Bandwidths using BWSEL (kHz)" & vbCrLf
-        If chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Then
+        If chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5375 Then
             For row As Integer = values.Count - 1 To 0 Step -1
                 ans &= "  " & (values.Getf3dbItem(row) / 1000).ToString("f2") & " (BWSEL_REG = " & values.GetkItem(row).ToString & ")" & vbCrLf
             Next
-        ElseIf chipType = ChipTypeOption.Si5324 Or chipType = ChipTypeOption.Si5327 Or chipType = ChipTypeOption.Si5369 Then
+        ElseIf chipType = ChipTypeOption.Si5324 Or chipType = ChipTypeOption.Si5327 Or chipType = ChipTypeOption.Si5369 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5376 Then
             ' Assigns rather than appends, replacing the kHz header with the Hz one.
             ans = "Available Loop Bandwidths using BWSEL (Hz)" & vbCrLf
             For row As Integer = values.Count - 1 To 0 Step -1
