@@ -29,7 +29,6 @@ Partial Class ctlSetting
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.box.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.box.ItemHeight = 13
         Me.box.Location = New System.Drawing.Point(0, 0)
         Me.box.MaxDropDownItems = 24
         Me.box.Name = "box"
