@@ -70,10 +70,10 @@ Partial Class frmDeviceSelectorI2C
         'gbxPartSelector
         '
         Me.gbxPartSelector.BackColor = System.Drawing.Color.White
-        Me.gbxPartSelector.Controls.Add(Me.PictureBox1)
         Me.gbxPartSelector.Controls.Add(Me.rbSi5326)
         Me.gbxPartSelector.Controls.Add(Me.rbSi5319)
         Me.gbxPartSelector.Controls.Add(Me.rbSi5324)
+        Me.gbxPartSelector.Controls.Add(Me.PictureBox1)
         Me.gbxPartSelector.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.gbxPartSelector.Location = New System.Drawing.Point(8, 8)
         Me.gbxPartSelector.Name = "gbxPartSelector"
