@@ -1,0 +1,199 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DSPLLsim
+Imports PrecisionClockMgr
+
+''' <summary>
+''' DSPLLsim's jobs run as a user runs them: frmMain is shown, its start sequence opens the selector
+''' and the start wizard, and a user (a timer) answers each dialog. On "connect" the DSPLLs are the
+''' board stand-in's.
+''' </summary>
+Public Class DSPLLsimTests
+
+    ''' <summary>
+    ''' Answers the dialogs frmMain opens: the selector (chip button, connect or not), the start
+    ''' wizard (option button) and a plan wizard (DSPLL B left out, 19.44 MHz to 155.52 MHz). Any
+    ''' other message is answered OK.
+    ''' </summary>
+    Private Class User
+        Public Chip As String = "rbSi5324"
+        Public Connect As Boolean
+        Public StartOption As String = "rbDefault"
+        Private WithEvents _timer As New Timer With {.Interval = 50, .Enabled = True}
+
+        Private Sub Answer(sender As Object, e As EventArgs) Handles _timer.Tick
+            _timer.Stop()
+            For Each dlg As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                If TypeOf dlg Is frmDeviceSelectorI2C Then
+                    Find(Of RadioButton)(dlg, Chip).Checked = True
+                    Find(Of RadioButton)(dlg, If(Connect, "rbConnect", "rbDisconnect")).Checked = True
+                    Find(Of Button)(dlg, "btnOk").PerformClick()
+                ElseIf TypeOf dlg Is frmStart Then
+                    Find(Of RadioButton)(dlg, StartOption).Checked = True
+                    Find(Of Button)(dlg, "btnOk").PerformClick()
+                ElseIf TypeOf dlg Is frmFrequencyPlannerSi537x OrElse TypeOf dlg Is frmFrequencyPlannerFreeRunApollo Then
+                    Find(Of CheckBox)(dlg, "cbxB").Checked = False
+                    Find(Of Button)(dlg, "btnNextSelection").PerformClick()
+                    Find(Of NumericUpDown)(dlg, "nudFin").Value = 19.44D
+                    Find(Of NumericUpDown)(dlg, "nudFout").Value = 155.52D
+                    Find(Of Button)(dlg, "btnCalRatio").PerformClick()
+                    For page As Integer = 1 To 6
+                        Dim b As Control = {"btnNextConfiguration", "btnNextSearch", "btnNextPlans", "btnNextN3", "btnNextNCLS"}.SelectMany(Function(n) dlg.Controls.Find(n, True)).FirstOrDefault(Function(c) c.Visible)
+                        If b IsNot Nothing Then CType(b, Button).PerformClick()
+                    Next
+                    Find(Of Button)(dlg, "btnOk").PerformClick()
+                ElseIf dlg.Modal AndAlso Not TypeOf dlg Is frmLoadIdle Then
+                    dlg.DialogResult = DialogResult.OK
+                End If
+            Next
+            _timer.Start()
+        End Sub
+
+        Public Sub Leave()
+            _timer.Dispose()
+        End Sub
+    End Class
+
+    Private Shared Function Find(Of T As Control)(parent As Control, name As String) As T
+        Return CType(parent.Controls.Find(name, True)(0), T)
+    End Function
+
+    Private Shared Function Run(f As frmMain, name As String, ParamArray args() As Object) As Object
+        Return GetType(frmMain).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
+    End Function
+
+    ''' <summary>
+    ''' Shows frmMain and lets its start sequence run until a plan is shown.
+    ''' </summary>
+    Private Shared Function Start(user As User) As frmMain
+        Dim f As New frmMain
+        f.Show()
+        Dim until As Date = Now.AddSeconds(60)
+        Do Until Find(Of RichTextBox)(f, "rtbCurrent").Text.Contains("Frequency Plan") OrElse Now > until
+            Application.DoEvents()
+        Loop
+        user.Leave()
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' Reads (and first writes, when value is given) a register of a stand-in DSPLL (0 to 3 = A to D).
+    ''' </summary>
+    Private Shared Function Board(dspll As Integer, address As Byte, Optional value As Integer = -1) As Byte
+        Dim link As New PrecisionClkLowLevel
+        link.CommunicationMode = MCUInterface.F32xMCUCommunication.CommunicationModeType.I2C
+        link.I2C_ADDRESS = &H68 + dspll
+        link.Open(frmMain._glue(0).serialNumber)
+        Try
+            link.SetAddress(address)
+            If value >= 0 Then link.Write(CByte(value)) : link.SetAddress(address)
+            Return link.Read()
+        Finally
+            link.Close()
+        End Try
+    End Function
+
+    <Theory>
+    <InlineData("rbSi5324", "Si5374")>
+    <InlineData("rbSi5319", "Si5375")>
+    Public Sub InitializeOfflineShowsTheIdlePlanOfEachDSPLL(button As String, chip As String)
+        Dim f As frmMain = Start(New User With {.Chip = button})
+        For Each g As Glue In frmMain._glue
+            Assert.Equal(chip, g.CurrentChipType.ToString)
+            Assert.True(g.planAnswer.isIdlePlan)
+            Assert.Equal(121109000L, CLng(g.planAnswer.fout1))
+        Next
+        Assert.StartsWith(chip & " Frequency Plan", Find(Of RichTextBox)(f, "rtbCurrent").Text)
+        Assert.Equal(5, Find(Of TabControl)(f, "tcMain").TabPages.Count)
+        Assert.Equal("0x3", CType(Find(Of DataGrid)(f, "dgSettings").DataSource, DataTable).Rows.Find("BWSEL_REG")(3))
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub InitializeOnTheBoardWritesTheIdleMapsAndTabEditsReachIt()
+        Dim f As frmMain = Start(New User With {.Connect = True})
+        Assert.True(frmMain._glue(0).Connected)
+        For dspll As Integer = 0 To 3
+            Assert.Equal(&H60, CInt(Board(dspll, 25)))
+        Next
+        Find(Of ctlComboBox)(f, "cbxBypass").SelectedIndex = 1
+        Assert.Equal(2, Board(0, 0) And 2)
+
+        Board(0, 0, Board(0, 0) And Not 2)
+        Run(f, "mnuReadAll_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(0, Find(Of ctlComboBox)(f, "cbxBypass").SelectedIndex)
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub WriteAllIcalAllClearFlagsAndDisconnectOnTheBoard()
+        Dim f As frmMain = Start(New User With {.Connect = True})
+        Dim bwsel As Byte = Board(0, 2)
+        Board(0, 2, 0)
+        Run(f, "mnuWriteAll_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(bwsel, Board(0, 2))
+
+        For dspll As Integer = 0 To 3
+            Board(dspll, 136, 0)
+        Next
+        Run(f, "mnuICALAll_Click", Nothing, EventArgs.Empty)
+        For dspll As Integer = 0 To 3
+            Assert.Equal(&H40, Board(dspll, 136) And &H40)
+        Next
+
+        Board(0, 131, 7)
+        Board(0, 132, &HE)
+        Find(Of TabControl)(f, "tcMain").SelectedIndex = 3
+        Find(Of Button)(f, "btnClear").PerformClick()
+        Assert.Equal({0, 0}, {CInt(Board(0, 131)), CInt(Board(0, 132))})
+
+        Run(f, "mnuOffline_Click", Nothing, EventArgs.Empty)
+        Assert.False(frmMain._glue.Any(Function(g) g.Connected))
+        f.Hide()
+    End Sub
+
+    <Theory>
+    <InlineData("rbNew", False)>
+    <InlineData("rbNewConfigFreeRun", True)>
+    Public Sub NewPlanIsWrittenToTheChosenDSPLLsAndShown(startOption As String, freeRun As Boolean)
+        Dim f As frmMain = Start(New User With {.StartOption = startOption})
+        Dim a As Glue = frmMain._glue(0)
+        Assert.Equal(155520000L, CLng(a.planAnswer.fout1))
+        Assert.Equal(freeRun, a.planAnswer.useFreeRun)
+        Assert.Equal(CLng(a.planAnswer.N1_HS - 4), CLng(a.dut.ReadSetting("N1_HS")))
+        Assert.True(frmMain._glue(1).planAnswer.isIdlePlan)
+        Assert.Contains("155.520000", Find(Of RichTextBox)(f, "rtbCurrent").Text)
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub SavedPlansFileOpensAgainAndDSPLLsSwitch()
+        Dim f As frmMain = Start(New User)
+        Dim file As String = IO.Path.GetTempFileName()
+        CType(Run(f, "MakeFileMgr", True), Si537xFileMgr).SaveFile(file)
+        frmMain._glue(2).dut.WriteSetting("N1_HS", 0UL)
+        Dim fileMgr As Si537xFileMgr = CType(Run(f, "MakeFileMgr", False), Si537xFileMgr)
+        fileMgr.ParseFile(file)
+        IO.File.Delete(file)
+        Assert.Equal(7L, CLng(fileMgr.GetFreqPlan(2).N1_HS))
+        Assert.Equal(3UL, frmMain._glue(2).dut.ReadSetting("N1_HS"))
+
+        Find(Of RadioButton)(f, "rbDeviceC").Checked = True
+        Assert.Equal(CByte(2), frmMain._curr)
+        Assert.Equal(5, Find(Of TabControl)(f, "tcMain").TabPages.Count)
+        f.Hide()
+    End Sub
+
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub MessageShowsDetailsOnlyWhenAsked(useDetails As Boolean)
+        Using m As New frmMsgBox With {.UseDetailsFeature = useDetails, .Message = "m", .Details = "d"}
+            m.Show()
+            Dim details As Button = Find(Of Button)(m, "btnDetails")
+            Assert.Equal(useDetails, details.Visible)
+            details.PerformClick()
+            Assert.Equal(useDetails, Find(Of TextBox)(m, "txtDetails").Visible)
+        End Using
+    End Sub
+End Class
