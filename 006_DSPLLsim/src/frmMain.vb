@@ -1326,6 +1326,10 @@ Public Class frmMain
 #End Region
 
     Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' Application.Exit and Close raise Closing again, which then has nothing left to do.
+        Static closing As Boolean
+        If closing Then Return
+        closing = True
         Application.DoEvents()
         Application.Exit()
         Close()
