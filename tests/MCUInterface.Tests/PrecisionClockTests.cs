@@ -68,10 +68,10 @@ namespace MCUInterface.Tests
 				Assert.Equal(name.ToLower(), dut.GetSettingInformation(name).name.Value.ToLower());
 			foreach (string name in new[] { "N1_HS", "NC1_LS", "NC2_LS", "N2_HS", "N2_LS", "N31", "N32", "FREE_RUN" })
 				dut.GetSettingInformation(name);
-			foreach (string name in new[] { "cs0_output_enable", "cs1_output_enable", "RSTb", "ref_lol" })
+			foreach (string name in new[] { "RSTb", "ref_lol" })
 				pins.GetPinDescription(name);
 			foreach (string letter in new[] { "A", "B", "C", "D" })
-				foreach (string pin in new[] { "RSTB_", "CS_CA_", "IRQ_", "LOL_" })
+				foreach (string pin in new[] { "RSTB_", "CS_CA_", "CS_OUTPUT_ENABLE_", "IRQ_", "LOL_" })
 					Assert.Equal(pin + letter, pins.GetPinDescription(pin.ToLower() + letter).name.Value);
 		}
 
