@@ -10,10 +10,10 @@ namespace PrecisionClock
 	public class PrecisionClkLowLevelPin : ILowLevelControllerPin
 	{
 		/// <summary>
-		/// CPLD register holding RSTb of DSPLL A to D in bits 4 to 7.
+		/// CPLD register holding RSTb of DSPLL A to D in bits 0 to 3.
 		/// </summary>
-		public const byte RSTB_REGISTER = 1;
-		const byte RSTB_A_BIT = 4;
+		public const byte RSTB_REGISTER = 8;
+		const byte RSTB_A_BIT = 0;
 
 		PrecisionClkLowLevel _cpld = new PrecisionClkLowLevel();
 
