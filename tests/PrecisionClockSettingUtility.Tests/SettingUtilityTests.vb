@@ -236,7 +236,9 @@ Public Class SettingUtilityTests
         f.mnuIcal.PerformClick()
         f.mnuResetPin.PerformClick()
         Assert.Equal({&H80, &H80, &H40, &H80}, Enumerable.Range(0, 4).Select(Function(i) Reg(i, 136)))
-        Assert.Equal(&H40, Cpld(PrecisionClkLowLevelPin.RSTB_REGISTER))
+        Dim pins As New PrecisionClkPin
+        pins.Open(False, ChipTypeOption.Si5374, Serial)
+        Assert.Equal(pins.GetPinDescription("RSTB_C").mask.Value, Cpld(PrecisionClkLowLevelPin.RSTB_REGISTER))
         f.mnuICALAll.PerformClick()
         Assert.Equal({&HC0, &HC0, &H40, &HC0}, Enumerable.Range(0, 4).Select(Function(i) Reg(i, 136)))
     End Sub
