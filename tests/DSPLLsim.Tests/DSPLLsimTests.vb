@@ -1,8 +1,3 @@
-Imports System.Reflection
-Imports System.Windows.Forms
-Imports DSPLLsim
-Imports PrecisionClockMgr
-
 ''' <summary>
 ''' DSPLLsim's jobs run as a user runs them: frmMain is shown, its start sequence opens the selector
 ''' and the start wizard, and a user (a timer) answers each dialog. On "connect" the DSPLLs are the

@@ -1,7 +1,3 @@
-Imports System.Reflection
-Imports System.Windows.Forms
-Imports PrecisionClockMgr
-
 Public Class ControlTests
 
     Private Shared Sub Click(ctl As Control)

@@ -1,8 +1,3 @@
-Imports System.IO
-Imports MCUInterface
-Imports FrequencyPlanner
-Imports PrecisionClockMgr
-
 ''' <summary>
 ''' Glue for DSPLL A of an Si5375 with no board, set up as frmMain does when it works offline.
 ''' </summary>

@@ -1,6 +1,3 @@
-Imports System.Windows.Forms
-Imports PrecisionClockMgr
-
 ''' <summary>
 ''' The two wizards DSPLLsim opens, shown and driven with typed frequencies to a plan for the
 ''' DSPLLs chosen (A, C and D; B left out).

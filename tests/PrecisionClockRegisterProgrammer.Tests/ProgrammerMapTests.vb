@@ -1,8 +1,3 @@
-Imports System.Data
-Imports System.IO
-Imports MCUInterface
-Imports PrecisionClockRegisterProgrammer
-
 ''' <summary>
 ''' ProgrammerMap's jobs on the board stand-in (libSiUSBXp.so, serial number EVB0001), DSPLL C.
 ''' </summary>

@@ -1,8 +1,3 @@
-Imports System.Reflection
-Imports System.Windows.Forms
-Imports PrecisionClockEVB
-Imports PrecisionClockSettingUtility
-
 ''' <summary>
 ''' Answers the modal dialogs a handler opens: the connect dialog with the given choice and DSPLL,
 ''' every message box by closing it (and counting it).

@@ -1,10 +1,3 @@
-Imports System.Data
-Imports System.IO
-Imports System.Reflection
-Imports System.Windows.Forms
-Imports MCUInterface
-Imports RegisterViewer
-
 ''' <summary>
 ''' The Register Viewer's jobs on the board stand-in (libSiUSBXp.so, serial number EVB0001), through
 ''' Operations and RegViewMain's own handlers where they run without a modal dialog.
