@@ -61,20 +61,8 @@ namespace FrequencyPlanner
 		/// </summary>
 		public FrequencyPlanListFreeRun SelectPlansByLetter(FrequencyPlanListFreeRun list, string letter, bool vcoManagement)
 		{
-			List<FrequencyPlanValuesFreeRun> rows = new List<FrequencyPlanValuesFreeRun>();
-			for (int i = 0; i < list.Count; i++)
-			{
-				rows.Add(list[i]);
-			}
-			if (vcoManagement)
-			{
-				rows = FrequencyPlanInexact.SelectByFoscBand(rows, "abcd".IndexOf(letter.ToLower()));
-			}
 			FrequencyPlanListFreeRun selected = new FrequencyPlanListFreeRun();
-			foreach (FrequencyPlanValuesFreeRun r in rows)
-			{
-				selected.Add(r);
-			}
+			selected.AddRange(vcoManagement ? FrequencyPlanInexact.SelectByFoscBand(list.Items, "abcd".IndexOf(letter.ToLower())) : list.Items);
 			return selected;
 		}
 
@@ -147,10 +135,7 @@ namespace FrequencyPlanner
 			}
 			FrequencyPlanInexact.Trim(kept);
 			FrequencyPlanListFreeRun list = new FrequencyPlanListFreeRun();
-			foreach (FrequencyPlanValuesFreeRun p in kept)
-			{
-				list.Add(p);
-			}
+			list.AddRange(kept);
 			return list;
 		}
 	}

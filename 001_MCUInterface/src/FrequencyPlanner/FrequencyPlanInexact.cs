@@ -174,10 +174,7 @@ namespace FrequencyPlanner
 			}
 			Trim(rows);
 			FrequencyPlanListInexact list = new FrequencyPlanListInexact();
-			foreach (FrequencyPlanValuesInexact r in rows)
-			{
-				list.Add(r);
-			}
+			list.AddRange(rows);
 			return list;
 		}
 
@@ -279,21 +276,13 @@ namespace FrequencyPlanner
 			{
 				all = new FrequencyPlanInexact().GetUniqueFoscValues(all);
 			}
-			List<FrequencyPlanValuesInexact> rows = new List<FrequencyPlanValuesInexact>();
-			for (int i = 0; i < all.Count; i++)
-			{
-				rows.Add(all[i]);
-			}
 			FrequencyPlanListInexact[] lists = new FrequencyPlanListInexact[4];
 			for (int die = 0; die < 4; die++)
 			{
 				lists[die] = new FrequencyPlanListInexact();
 				if (dieWithPlans[die])
 				{
-					foreach (FrequencyPlanValuesInexact r in vcoManagement ? SelectByFoscBand(rows, die) : rows)
-					{
-						lists[die].Add(r);
-					}
+					lists[die].AddRange(vcoManagement ? SelectByFoscBand(all.Items, die) : all.Items);
 				}
 			}
 			return lists;

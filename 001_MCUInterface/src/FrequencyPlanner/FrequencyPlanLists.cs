@@ -5,7 +5,7 @@ using System.IO;
 namespace FrequencyPlanner
 {
 	/// <summary>
-	/// The list part shared by the plan lists: Count, Item(index) and Add.
+	/// The list part shared by the plan lists: Count, Item(index), Add and, for the planners, the rows themselves.
 	/// </summary>
 	public class FrequencyPlanList<T>
 	{
@@ -24,6 +24,16 @@ namespace FrequencyPlanner
 		public void Add(T item)
 		{
 			_items.Add(item);
+		}
+
+		internal List<T> Items
+		{
+			get { return _items; }
+		}
+
+		internal void AddRange(IEnumerable<T> items)
+		{
+			_items.AddRange(items);
 		}
 	}
 
@@ -46,11 +56,6 @@ namespace FrequencyPlanner
 	/// </summary>
 	public class FrequencyPlanListInexact : FrequencyPlanList<FrequencyPlanValuesInexact>
 	{
-		internal void SortByError()
-		{
-			_items.Sort(CompareByError);
-		}
-
 		internal static int CompareByError(FrequencyPlanValuesInexact a, FrequencyPlanValuesInexact b)
 		{
 			int c = Math.Abs(a.foutError).CompareTo(Math.Abs(b.foutError));
@@ -80,11 +85,6 @@ namespace FrequencyPlanner
 	/// </summary>
 	public class FrequencyPlanListFreeRun : FrequencyPlanList<FrequencyPlanValuesFreeRun>
 	{
-		internal void SortByError()
-		{
-			_items.Sort(FrequencyPlanListInexact.CompareByError);
-		}
-
 		/// <summary>
 		/// Writes the plans with the columns of the free-run wizard's grid.
 		/// </summary>
