@@ -224,7 +224,7 @@ Public Class Glue
             ' leaves it False, which reports a mismatch.
             finishState = chipType = ChipTypeOption.Si5316 Or chipType = ChipTypeOption.Si5322 Or chipType = ChipTypeOption.Si5323 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326
         ElseIf evbType = EEPROM.EVBType.Si5368OMO Then
-            finishState = chipType = ChipTypeOption.Si5365 Or chipType = ChipTypeOption.Si5366 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5375 Or chipType = ChipTypeOption.Si5376
+            finishState = chipType = ChipTypeOption.Si5365 Or chipType = ChipTypeOption.Si5366 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368
         ElseIf evbType = EEPROM.EVBType.Si5316Leapfrog Then
             finishState = chipType = ChipTypeOption.Si5316
         ElseIf evbType = EEPROM.EVBType.Si5319Leapfrog Then
@@ -700,17 +700,17 @@ Public Class Glue
     End Function
     ''' <summary>
     ''' Rows are written in reverse, so the item at Count - 1 comes first. Units depend on chip
-    ''' type: kHz with 2 decimals for Si5319, 5325, 5326, 5367, 5368 and 5375; Hz with 0 decimals for
-    ''' Si5324, 5327, 5369, 5374 and 5376; Hz with 3 decimals for Si5328. Every other chip prints the BWSEL pin
+    ''' type: kHz with 2 decimals for Si5319, 5325, 5326, 5367 and 5368; Hz with 0 decimals for
+    ''' Si5324, 5327, 5369, 5374, 5375 and 5376; Hz with 3 decimals for Si5328. Every other chip prints the BWSEL pin
     ''' string. For example, an f3db of 4100 Hz prints "4.10" in the kHz branch.
     ''' </summary>
     Public Shared Function CreateLoopBWAnswer(chipType As ChipTypeOption, values As LoopBandwidthValues) As String
         Dim ans As String = "Available Loop Bandwidths using BWSEL (kHz)" & vbCrLf
-        If chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Or chipType = ChipTypeOption.Si5375 Then
+        If chipType = ChipTypeOption.Si5319 Or chipType = ChipTypeOption.Si5325 Or chipType = ChipTypeOption.Si5326 Or chipType = ChipTypeOption.Si5367 Or chipType = ChipTypeOption.Si5368 Then
             For row As Integer = values.Count - 1 To 0 Step -1
                 ans &= "  " & (values.Getf3dbItem(row) / 1000).ToString("f2") & " (BWSEL_REG = " & values.GetkItem(row).ToString & ")" & vbCrLf
             Next
-        ElseIf chipType = ChipTypeOption.Si5324 Or chipType = ChipTypeOption.Si5327 Or chipType = ChipTypeOption.Si5369 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5376 Then
+        ElseIf chipType = ChipTypeOption.Si5324 Or chipType = ChipTypeOption.Si5327 Or chipType = ChipTypeOption.Si5369 Or chipType = ChipTypeOption.Si5374 Or chipType = ChipTypeOption.Si5375 Or chipType = ChipTypeOption.Si5376 Then
             ' Assigns rather than appends, replacing the kHz header with the Hz one.
             ans = "Available Loop Bandwidths using BWSEL (Hz)" & vbCrLf
             For row As Integer = values.Count - 1 To 0 Step -1

@@ -835,7 +835,7 @@ Public Class frmMain
 
     Public Shared Sub MakeMsgBox(ByVal msg As String, ByVal details As String)
         Dim msgBox As New frmMsgBox
-        msgBox.UseDetailsFeature = (details.Length = 0) ' prevents bad code from being put in 
+        msgBox.UseDetailsFeature = (details.Length > 0) ' a details box only when there are details
         msgBox.FormTitle = "Si537x DSPLLsim Status"
         msgBox.Message = msg
         msgBox.Details = details

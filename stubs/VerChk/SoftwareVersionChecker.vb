@@ -43,10 +43,10 @@ Public Class SoftwareVersionChecker
     End Function
 
     ''' <summary>
-    ''' Hands the setting's download page to the system, which opens it with its own viewer.
+    ''' Hands the setting's download page to xdg-open, which opens it with the system's own viewer.
     ''' </summary>
     Public Sub GoToDownloadPage()
         If _downloadPage.Length = 0 Then Return
-        Process.Start(_downloadPage)
+        Process.Start("xdg-open", """" & _downloadPage & """")
     End Sub
 End Class
