@@ -9,7 +9,8 @@ namespace FrequencyPlanner
 	/// outputs are the standard SONET (19.44 x 2^n MHz) and datacom (Ethernet) rates; SONET_DATACOM maps SONET inputs
 	/// to datacom outputs. A row's f3 is GCD(fin, fout), its pins FRQSEL = the output's index in L/M/H levels and
 	/// FRQTBL = the table (L SONET, M datacom, H SONET to datacom); the second table (8A34042/45) is named "B".
-	/// With frame sync, SONET rows give an 8 kHz FS_OUT (the SONET frame rate).
+	/// With frame sync, SONET rows give an 8 kHz FS_OUT (the SONET frame rate). The code gives no table: the rates
+	/// and the FRQSEL/FRQTBL codes are assumed, not the chips' published tables.
 	/// </summary>
 	public class FrequencyPlanPin
 	{

@@ -5,7 +5,7 @@ namespace FrequencyPlanner
 {
 	/// <summary>
 	/// Si5316 plans: CKOUT = CKIN, FRQSEL[1:0] chosen from the band that holds CKIN. Bands as the Si5316 wizard lists
-	/// them (about +/-15% around 19.44 x 2^n MHz); f3 is taken as CKIN / 2^n, about 19.44 MHz in every band.
+	/// them (about +/-15% around 19.44 x 2^n MHz); f3 is taken as CKIN / 2^n, about 19.44 MHz in every band (assumed).
 	/// </summary>
 	public class FrequencyPlanSi5316
 	{

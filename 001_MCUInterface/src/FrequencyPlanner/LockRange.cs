@@ -35,7 +35,7 @@ namespace FrequencyPlanner
 		}
 
 		/// <summary>
-		/// A pin plan gives no dividers: its fosc is taken as the lowest multiple of fout in the DCO range.
+		/// A pin plan gives no dividers: its fosc is taken as the lowest multiple of fout in the DCO range (assumed).
 		/// </summary>
 		public string FindRange(FrequencyPlanValuesPin plan)
 		{

@@ -55,6 +55,7 @@ namespace FrequencyPlanner
 	/// Si5374/75/76: 4 Hz to 525 Hz; Si5316, Si5319, Si5323, Si5326, Si5366 and Si5368: 60 Hz to 8.4 kHz; wideband
 	/// Si5322, Si5325, Si5365 and Si5367: 30 kHz to 1.3 MHz; Si5328: 0.05 Hz to 6 Hz), not the value per BWSEL. Within
 	/// the span this model doubles the bandwidth per BWSEL step: f3dB(k) = f3 x 2^(k - 15), k = 0..15 (pins: 0..8).
+	/// That step rule and the BWSEL pin levels of each k are assumed (not in the code).
 	/// </summary>
 	public class LoopBandwidth
 	{

@@ -22,16 +22,16 @@ namespace PrecisionClock
 		public const byte CMD_READ_INCREMENT = 0xA0;
 
 		// RST_REG is bit 7 and ICAL bit 6 of register 136 (chip register map)
-		const byte RESET_ICAL_REGISTER = 136;
-		const byte RST_REG = 0x80;
-		const byte ICAL = 0x40;
-		const int TIMEOUT_MS = 100;
+		private const byte RESET_ICAL_REGISTER = 136;
+		private const byte RST_REG = 0x80;
+		private const byte ICAL = 0x40;
+		private const int TIMEOUT_MS = 100;
 
-		F32xMCUCommunication _mcu = new F32xMCUCommunication();
-		F32xMCUCommunication.CommunicationModeType _mode = F32xMCUCommunication.CommunicationModeType.SPI;
-		int _i2cAddress = PrecisionClockEVB.Identifier.I2C_ADDR_A;
-		int _slaveAddress = -1;
-		byte _address;
+		private F32xMCUCommunication _mcu = new F32xMCUCommunication();
+		private F32xMCUCommunication.CommunicationModeType _mode = F32xMCUCommunication.CommunicationModeType.SPI;
+		private int _i2cAddress = PrecisionClockEVB.Identifier.I2C_ADDR_A;
+		private int _slaveAddress = -1;
+		private byte _address;
 
 		public PrecisionClkLowLevel()
 		{

@@ -13,9 +13,9 @@ namespace PrecisionClock
 		/// CPLD register holding RSTb of DSPLL A to D in bits 0 to 3.
 		/// </summary>
 		public const byte RSTB_REGISTER = 8;
-		const byte RSTB_A_BIT = 0;
+		private const byte RSTB_A_BIT = 0;
 
-		PrecisionClkLowLevel _cpld = new PrecisionClkLowLevel();
+		private PrecisionClkLowLevel _cpld = new PrecisionClkLowLevel();
 
 		public PrecisionClkLowLevelPin()
 		{

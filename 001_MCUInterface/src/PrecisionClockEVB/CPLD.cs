@@ -11,7 +11,7 @@ namespace PrecisionClockEVB
 		public const int SLAVE_ADDRESS = 1;
 		public const byte BUILD_REGISTER = 0;
 
-		PrecisionClkLowLevelPin _cpld = new PrecisionClkLowLevelPin();
+		private PrecisionClkLowLevelPin _cpld = new PrecisionClkLowLevelPin();
 
 		public CPLD()
 		{

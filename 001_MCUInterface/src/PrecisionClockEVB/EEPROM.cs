@@ -8,7 +8,7 @@ namespace PrecisionClockEVB
 	public class EEPROM
 	{
 		public const int SLAVE_ADDRESS = 0;
-		const byte EVB_TYPE_ADDRESS = 0;
+		private const byte EVB_TYPE_ADDRESS = 0;
 
 		public enum EVBType
 		{
@@ -27,8 +27,8 @@ namespace PrecisionClockEVB
 			Si5328Leapfrog
 		}
 
-		string _mcuIdentifier;
-		int _slaveAddress;
+		private string _mcuIdentifier;
+		private int _slaveAddress;
 
 		/// <param name="slaveAddress">Slave address of the EEPROM on the EVB (SLAVE_ADDRESS)</param>
 		public EEPROM(string mcuIdentifier, int slaveAddress)

@@ -10,7 +10,7 @@ namespace PrecisionClockEVB
 	public static class SerialNumberDevice
 	{
 		public const int SLAVE_ADDRESS = 2;
-		const byte SERIAL_NUMBER_LENGTH = 16;
+		private const byte SERIAL_NUMBER_LENGTH = 16;
 
 		/// <param name="slaveAddress">Slave address of the device on the EVB (SLAVE_ADDRESS)</param>
 		public static string ReadSerialNumberDevice(string mcuIdentifier, int slaveAddress)
