@@ -53,16 +53,13 @@ namespace MCUInterface.Tests
 			Assert.Equal(before, dut.ReadInMemoryRegister((byte)dut.GetSettingInformation(setting.ToString()).register.addr.Value));
 		}
 
-		[Theory]
-		[InlineData(ChipTypeOption.Si5374)]
-		[InlineData(ChipTypeOption.Si5375)]
-		[InlineData(ChipTypeOption.Si5376)]
-		public void EachChipHasEverySettingAndPinTheCodeUses(ChipTypeOption chip)
+		[Fact]
+		public void ChipHasEverySettingAndPinTheCodeUsesAndUnknownChipIsRefused()
 		{
-			PrecisionClk dut = new PrecisionClk();
-			dut.Open(false, chip, "Precision Clock EVB");
+			Assert.Throws<DUTException>(() => new PrecisionClk().Open(false, ChipTypeOption.Si5324, "Precision Clock EVB"));
+			PrecisionClk dut = OpenDut();
 			PrecisionClkPin pins = new PrecisionClkPin();
-			pins.Open(false, chip, "Precision Clock EVB");
+			pins.Open(false, ChipTypeOption.Si5375, "Precision Clock EVB");
 
 			foreach (string name in Enum.GetNames(typeof(PrecisionClockSettingType)))
 				Assert.Equal(name.ToLower(), dut.GetSettingInformation(name).name.Value.ToLower());

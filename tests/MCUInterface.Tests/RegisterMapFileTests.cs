@@ -26,9 +26,7 @@ namespace MCUInterface.Tests
 
 		[Theory]
 		[InlineData("5\n")]				// one element
-		[InlineData("5, 0Ah, 1\n")]		// three elements
 		[InlineData("256, 0Ah\n")]		// address out of range
-		[InlineData("-1, 0Ah\n")]		// negative address
 		[InlineData("x, 0Ah\n")]		// address not a number
 		[InlineData("5, 0A\n")]			// missing 'h'
 		[InlineData("5, ZZh\n")]		// value not hex

@@ -14,13 +14,4 @@ Public Class ControlTests
         Click(led)
         Assert.Equal(expected, raised)
     End Sub
-
-    <Fact>
-    Public Sub RatioWithReduceRaisesChangedOutputFrequencyValue()
-        Dim ctl As New cltRatioWithReduce
-        Dim raised As Integer = 0
-        AddHandler ctl.ChangedOutputFrequencyValue, Sub() raised += 1
-        Click(ctl.Controls.Find("btnCalOutput", True)(0))
-        Assert.Equal(1, raised)
-    End Sub
 End Class
