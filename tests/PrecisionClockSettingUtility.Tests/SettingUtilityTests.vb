@@ -1,6 +1,9 @@
+' The tests share one board stand-in (process memory): none runs beside another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Answers the modal dialogs a handler opens: the connect dialog with the given choice and DSPLL,
-''' every message box by closing it (and counting it).
+''' a file dialog with the file name it was given, every message box by closing it (and counting it).
 ''' </summary>
 Friend Class Answerer
     Implements IDisposable
@@ -22,6 +25,8 @@ Friend Class Answerer
                 CType(dlg.Controls.Find(_choice, True)(0), RadioButton).Checked = True
                 CType(dlg.Controls.Find("rb" & _letter, True)(0), RadioButton).Checked = True
                 dlg.btnOK.PerformClick()
+            ElseIf frm.GetType.Name = "DialogForm" AndAlso frm.AcceptButton IsNot Nothing Then
+                frm.AcceptButton.PerformClick()
             ElseIf frm.GetType.Name = "MessageBoxForm" Then
                 Messages += 1
                 frm.Close()
@@ -192,6 +197,25 @@ Public Class SettingUtilityTests
         Run(open, "RunParseAndLoad")
         Assert.Equal(DialogResult.OK, open.DialogResult)
         Assert.Equal({5, &H15, &H25, &H35}, Enumerable.Range(0, 4).Select(Function(i) Reg(i, 3)))
+    End Sub
+
+    <Fact>
+    Public Sub SaveOneDSPLL_GivesAFileThatOpensIntoAnotherOnly()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
+        Dim f As Form1 = Start(, "B")
+        For i As Integer = 0 To 3
+            Reg(i, 3, &H10 * i + 5)
+        Next
+        f.mnuReadAll.PerformClick()
+        f.SaveFileDialog.FileName = file
+        f.OpenFileDialog.FileName = file
+        Using New Answerer
+            f.mnuSaveRegMap.PerformClick()
+            f.rbC.Checked = True
+            f.mnuOpenRegMap.PerformClick()
+        End Using
+        Assert.EndsWith("Open complete", f.sbpStatus.Text)
+        Assert.Equal({5, &H15, &H15, &H35}, Enumerable.Range(0, 4).Select(Function(i) Reg(i, 3)))
     End Sub
 
     <Theory>

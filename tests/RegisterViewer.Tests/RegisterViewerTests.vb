@@ -1,3 +1,6 @@
+' The tests share one board stand-in (process memory) and set SIUSBXP_NO_BOARD for the whole process: none runs beside another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The Register Viewer's jobs on the board stand-in (libSiUSBXp.so, serial number EVB0001), through
 ''' Operations and RegViewMain's own handlers where they run without a modal dialog.
@@ -46,16 +49,23 @@ Public Class RegisterViewerTests
         Return GetType(RegViewMain).GetField(name, ANY).GetValue(form)
     End Function
 
+    ''' <summary>
+    ''' RegViewMain after Load, as Select EVB leaves it: the board chosen, DSPLL A.
+    ''' </summary>
+    Private Shared Function Connected() As RegViewMain
+        Dim form As New RegViewMain
+        Run(form, "Main_Load", Nothing, EventArgs.Empty)
+        CType(GetType(RegViewMain).GetProperty("LoadFormTimer", ANY).GetValue(form), Timer).Stop()
+        CType(Field(form, "ops"), Operations).SetMCUID(SERIAL, -1, &H68)
+        GetType(RegViewMain).GetField("_validMcuID", ANY).SetValue(form, True)
+        Return form
+    End Function
+
     <Fact>
     Public Sub ReadAllShowsTheChosenDSPLLInHexAndDecimal()
         WriteRegister(&H6B, 255, &HA7)
-        Using form As New RegViewMain
-            Run(form, "Main_Load", Nothing, EventArgs.Empty)
-            CType(GetType(RegViewMain).GetProperty("LoadFormTimer", ANY).GetValue(form), Timer).Stop()
-            ' As Select EVB leaves it with DSPLL A chosen; then DSPLL > D, Read All, Decimal.
-            CType(Field(form, "ops"), Operations).SetMCUID(SERIAL, -1, &H68)
-            GetType(RegViewMain).GetField("_validMcuID", ANY).SetValue(form, True)
-
+        Using form As RegViewMain = Connected()
+            ' DSPLL > D, Read All, Decimal.
             Run(form, "ChangeI2CAddress", "D")
             Run(form, "btnReadAll_Click", Nothing, EventArgs.Empty)
             Dim table As DataTable = CType(Field(form, "table"), DataTable)
@@ -81,14 +91,16 @@ Public Class RegisterViewerTests
         Next
 
         ' The page is laid out in a file before it goes to the printer; no printer is reached here.
+        Dim pageFile As String = Path.GetTempPath() & "temp_canbedeleted.txt"
+        IO.File.Delete(pageFile)
         Environment.SetEnvironmentVariable("CUPS_SERVER", Path.Combine(Path.GetTempPath(), "no_cups_socket"))
         Try
             Operations.PrintFileToDefaultPrinter(file)
-        Catch ex As Exception
+        Catch ex As Drawing.Printing.InvalidPrinterException
         Finally
             Environment.SetEnvironmentVariable("CUPS_SERVER", Nothing)
         End Try
-        Dim page() As String = IO.File.ReadAllLines(Path.GetTempPath() & "temp_canbedeleted.txt")
+        Dim page() As String = IO.File.ReadAllLines(pageFile)
         Assert.Equal(65, page.Length)
         Assert.StartsWith("  0,", page(1))
         Assert.Matches("^ 63,.* 127,.* 191,.* 255,", page(64))
@@ -109,6 +121,34 @@ Public Class RegisterViewerTests
         For i As Integer = 0 To 3
             Assert.Equal(&H40, ReadRegister(&H68 + i, 136))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub PinResetPullsTheChosenDSPLLsResetLowAndBack()
+        Dim pins As New PrecisionClkLowLevelPin
+        pins.Open(SERIAL)
+        ' RSTB_A, C and D high, RSTB_B low: only C may move.
+        pins.WriteReg(PrecisionClkLowLevelPin.RSTB_REGISTER, &HD)
+        Dim seen As New List(Of Byte)
+        Dim done As New Threading.ManualResetEvent(False)
+        Dim watcher As New Threading.Thread(Sub()
+                                                Do
+                                                    seen.Add(pins.ReadReg(PrecisionClkLowLevelPin.RSTB_REGISTER))
+                                                Loop Until done.WaitOne(0)
+                                            End Sub)
+        Using form As RegViewMain = Connected()
+            Run(form, "ChangeI2CAddress", "C")
+
+            ' The watcher reads CPLD register 8 on its own handle while the handler holds RSTB_C low.
+            watcher.Start()
+            Threading.SpinWait.SpinUntil(Function() seen.Count > 0)
+            Run(form, "mnuPinReset_Click", Nothing, EventArgs.Empty)
+            done.Set()
+            watcher.Join()
+        End Using
+        seen.Add(pins.ReadReg(PrecisionClkLowLevelPin.RSTB_REGISTER))
+        pins.Close()
+        Assert.Equal(New Byte() {&HD, &H9, &HD}, seen.Where(Function(v, i) i = 0 OrElse v <> seen(i - 1)))
     End Sub
 
     <Fact>
