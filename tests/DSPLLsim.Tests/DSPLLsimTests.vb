@@ -7,13 +7,15 @@ Public Class DSPLLsimTests
 
     ''' <summary>
     ''' Answers the dialogs frmMain opens: the selector (chip button, connect or not), the start
-    ''' wizard (option button) and a plan wizard (DSPLL B left out, 19.44 MHz to 155.52 MHz). Any
-    ''' other message is answered OK.
+    ''' wizard (option button), a plan wizard (DSPLL B left out, 19.44 MHz to 155.52 MHz) and a file
+    ''' dialog (File). Any other message is answered OK and its text kept in Shown.
     ''' </summary>
     Private Class User
         Public Chip As String = "rbSi5324"
         Public Connect As Boolean
         Public StartOption As String = "rbDefault"
+        Public File As String
+        Public Shown As New List(Of String)
         Private WithEvents _timer As New Timer With {.Interval = 50, .Enabled = True}
 
         Private Sub Answer(sender As Object, e As EventArgs) Handles _timer.Tick
@@ -37,7 +39,18 @@ Public Class DSPLLsimTests
                         If b IsNot Nothing Then CType(b, Button).PerformClick()
                     Next
                     Find(Of Button)(dlg, "btnOk").PerformClick()
+                ElseIf dlg.Modal AndAlso dlg.GetType().DeclaringType Is GetType(CommonDialog) Then
+                    ' a file that is not there is not opened: Cancel, where Open would wait on a message
+                    Dim go As Boolean = IO.File.Exists(File) OrElse dlg.Controls.OfType(Of Button).Any(Function(b) b.Text = "Save")
+                    dlg.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = File
+                    dlg.Controls.OfType(Of Button).First(Function(b) If(go, b.Text = "Open" OrElse b.Text = "Save", b.Text = "Cancel")).PerformClick()
+                ElseIf dlg.Modal AndAlso TypeOf dlg Is frmMsgBox Then
+                    Dim m As frmMsgBox = CType(dlg, frmMsgBox)
+                    Shown.Add(m.Message & If(Find(Of Button)(m, "btnDetails").Visible, "Details: " & m.Details, ""))
+                    m.DialogResult = DialogResult.OK
                 ElseIf dlg.Modal AndAlso Not TypeOf dlg Is frmLoadIdle Then
+                    ' Mono's message box keeps its text in this field
+                    Shown.Add(CStr(dlg.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(dlg)))
                     dlg.DialogResult = DialogResult.OK
                 End If
             Next
@@ -78,7 +91,7 @@ Public Class DSPLLsimTests
         Dim link As New PrecisionClkLowLevel
         link.CommunicationMode = MCUInterface.F32xMCUCommunication.CommunicationModeType.I2C
         link.I2C_ADDRESS = &H68 + dspll
-        link.Open(frmMain._glue(0).serialNumber)
+        link.Open("EVB0001")
         Try
             link.SetAddress(address)
             If value >= 0 Then link.Write(CByte(value)) : link.SetAddress(address)
@@ -105,45 +118,97 @@ Public Class DSPLLsimTests
     End Sub
 
     <Fact>
-    Public Sub InitializeOnTheBoardWritesTheIdleMapsAndTabEditsReachIt()
+    Public Sub InitializeOnTheBoardWritesTheIdleMapsAndTabEditsAndReadsReachIt()
+        For dspll As Integer = 0 To 3
+            Board(dspll, 25, 0)
+        Next
+        Board(0, 0, Board(0, 0) And Not 2)
         Dim f As frmMain = Start(New User With {.Connect = True})
         Assert.True(frmMain._glue(0).Connected)
         For dspll As Integer = 0 To 3
             Assert.Equal(&H60, CInt(Board(dspll, 25)))
         Next
-        Find(Of ctlComboBox)(f, "cbxBypass").SelectedIndex = 1
+        Dim bypass As ctlComboBox = Find(Of ctlComboBox)(f, "cbxBypass")
+        bypass.SelectedIndex = 1
         Assert.Equal(2, Board(0, 0) And 2)
 
         Board(0, 0, Board(0, 0) And Not 2)
         Run(f, "mnuReadAll_Click", Nothing, EventArgs.Empty)
-        Assert.Equal(0, Find(Of ctlComboBox)(f, "cbxBypass").SelectedIndex)
+        Assert.Equal(0, bypass.SelectedIndex)
+
+        Board(0, 0, Board(0, 0) Or 2)
+        Find(Of TabControl)(f, "tcMain").SelectedIndex = 1
+        Run(f, "mnuReadTab_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(1, bypass.SelectedIndex)
         f.Hide()
     End Sub
 
     <Fact>
-    Public Sub WriteAllIcalAllClearFlagsAndDisconnectOnTheBoard()
+    Public Sub WriteAllIcalStatusAndDisconnectOnTheBoard()
         Dim f As frmMain = Start(New User With {.Connect = True})
         Dim bwsel As Byte = Board(0, 2)
         Board(0, 2, 0)
         Run(f, "mnuWriteAll_Click", Nothing, EventArgs.Empty)
         Assert.Equal(bwsel, Board(0, 2))
 
+        Find(Of RadioButton)(f, "rbDeviceC").Checked = True
         For dspll As Integer = 0 To 3
             Board(dspll, 136, 0)
         Next
+        Run(f, "mnuIcal_Click", Nothing, EventArgs.Empty)
+        Assert.Equal({0, 0, &H40, 0}, Enumerable.Range(0, 4).Select(Function(d) Board(d, 136) And &H40))
         Run(f, "mnuICALAll_Click", Nothing, EventArgs.Empty)
-        For dspll As Integer = 0 To 3
-            Assert.Equal(&H40, Board(dspll, 136) And &H40)
-        Next
+        Assert.Equal({&H40, &H40, &H40, &H40}, Enumerable.Range(0, 4).Select(Function(d) Board(d, 136) And &H40))
 
-        Board(0, 131, 7)
-        Board(0, 132, &HE)
+        Board(2, 131, 7)
+        Board(2, 132, &HE)
         Find(Of TabControl)(f, "tcMain").SelectedIndex = 3
+        Dim lamps() As LEDControl = {Find(Of LEDControl)(f, "ledLos1Flg"), Find(Of LEDControl)(f, "ledLolFlg")}
+        Find(Of Button)(f, "btnRead").PerformClick()
+        Assert.True(lamps.All(Function(l) l.LEDIsOn))
         Find(Of Button)(f, "btnClear").PerformClick()
-        Assert.Equal({0, 0}, {CInt(Board(0, 131)), CInt(Board(0, 132))})
+        Assert.Equal({0, 0}, {CInt(Board(2, 131)), CInt(Board(2, 132))})
+        Find(Of Button)(f, "btnRead").PerformClick()
+        Assert.False(lamps.Any(Function(l) l.LEDIsOn))
 
         Run(f, "mnuOffline_Click", Nothing, EventArgs.Empty)
         Assert.False(frmMain._glue.Any(Function(g) g.Connected))
+        Dim user As New User
+        frmMain._glue(2).dut.WriteSetting(PrecisionClockSettingType.CalibrateRegen, 0UL)
+        Run(f, "mnuIcal_Click", Nothing, EventArgs.Empty)
+        user.Leave()
+        Assert.Equal({"Please connect to the device before setting ICAL."}, user.Shown)
+        Assert.Equal(0UL, frmMain._glue(2).dut.ReadSetting(PrecisionClockSettingType.CalibrateRegen))
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub InputClockSelectionDrivesTheCSOutputEnablePinOfTheCurrentDSPLLOnly()
+        Dim f As frmMain = Start(New User With {.Connect = True})
+        Find(Of RadioButton)(f, "rbDeviceB").Checked = True
+        Dim others As Integer = frmMain._glue(1).dutPin.ReadRegister(2) And Not 2
+        For Each selection As Integer In {1, 0}
+            Find(Of ctlComboBox)(f, "cbxManualClockSelection").SelectedIndex = selection
+            Assert.Equal(others Or 2 * selection, CInt(frmMain._glue(1).dutPin.ReadRegister(2)))
+        Next
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub QueryEVBShowsItsFourLinesAndTheDetailsWhenTheBoardIsGone()
+        Dim f As frmMain = Start(New User With {.Connect = True})
+        Dim user As New User
+        Try
+            Run(f, "mnuQueryBoard_Click", Nothing, EventArgs.Empty)
+            ' the board is gone for the whole process: the tests of this class (one collection) run one at a time
+            Environment.SetEnvironmentVariable("SIUSBXP_NO_BOARD", "1")
+            Run(f, "mnuQueryBoard_Click", Nothing, EventArgs.Empty)
+        Finally
+            Environment.SetEnvironmentVariable("SIUSBXP_NO_BOARD", Nothing)
+            user.Leave()
+        End Try
+        Assert.Equal("EVB Serial Number: EVB0001|MCU Firmware Version: 1.00|CPLD Build: 3|EVB Type: None|", user.Shown(0).Replace(vbCrLf, "|"))
+        Assert.StartsWith("EVB Serial Number: not available|MCU Firmware Version: not available|CPLD Build: not available|EVB Type: not available|Details: Open:", user.Shown(1).Replace(vbCrLf, "|"))
         f.Hide()
     End Sub
 
@@ -162,33 +227,24 @@ Public Class DSPLLsimTests
     End Sub
 
     <Fact>
-    Public Sub SavedPlansFileOpensAgainAndDSPLLsSwitch()
+    Public Sub PlansSavedToAMapFileOpenAgainFromTheStartOptionAndDSPLLsSwitch()
         Dim f As frmMain = Start(New User)
-        Dim file As String = IO.Path.GetTempFileName()
-        CType(Run(f, "MakeFileMgr", True), Si537xFileMgr).SaveFile(file)
-        frmMain._glue(2).dut.WriteSetting("N1_HS", 0UL)
-        Dim fileMgr As Si537xFileMgr = CType(Run(f, "MakeFileMgr", False), Si537xFileMgr)
-        fileMgr.ParseFile(file)
-        IO.File.Delete(file)
-        Assert.Equal(7L, CLng(fileMgr.GetFreqPlan(2).N1_HS))
+        Dim user As New User With {.StartOption = "rbRead", .File = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")}
+        Try
+            Run(f, "mnuSaveAllMap_Click", Nothing, EventArgs.Empty)
+            frmMain._glue(2).dut.WriteSetting("N1_HS", 0UL)
+            frmMain._glue(2).planAnswer.N1_HS = 0
+            Run(f, "mnuNew_Click", Nothing, EventArgs.Empty)
+        Finally
+            user.Leave()
+            IO.File.Delete(user.File)
+        End Try
+        Assert.Equal(7L, CLng(frmMain._glue(2).planAnswer.N1_HS))
         Assert.Equal(3UL, frmMain._glue(2).dut.ReadSetting("N1_HS"))
 
         Find(Of RadioButton)(f, "rbDeviceC").Checked = True
         Assert.Equal(CByte(2), frmMain._curr)
         Assert.Equal(5, Find(Of TabControl)(f, "tcMain").TabPages.Count)
         f.Hide()
-    End Sub
-
-    <Theory>
-    <InlineData(True)>
-    <InlineData(False)>
-    Public Sub MessageShowsDetailsOnlyWhenAsked(useDetails As Boolean)
-        Using m As New frmMsgBox With {.UseDetailsFeature = useDetails, .Message = "m", .Details = "d"}
-            m.Show()
-            Dim details As Button = Find(Of Button)(m, "btnDetails")
-            Assert.Equal(useDetails, details.Visible)
-            details.PerformClick()
-            Assert.Equal(useDetails, Find(Of TextBox)(m, "txtDetails").Visible)
-        End Using
     End Sub
 End Class
