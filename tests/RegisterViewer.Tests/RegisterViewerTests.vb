@@ -9,31 +9,22 @@ Public Class RegisterViewerTests
     Private Const SERIAL As String = "EVB0001"
     Private Const ANY As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
 
-    Private Shared Function ReadRegister(ByVal i2cAddress As Integer, ByVal address As Byte) As Byte
+    ''' <summary>
+    ''' Register address of the DSPLL at i2cAddress on the board: written first when data is given, then read.
+    ''' </summary>
+    Private Shared Function Register(ByVal i2cAddress As Integer, ByVal address As Byte, Optional ByVal data As Integer = -1) As Byte
         Dim dut As New PrecisionClkLowLevel
         dut.CommunicationMode = F32xMCUCommunication.CommunicationModeType.I2C
         dut.I2C_ADDRESS = i2cAddress
         Try
             dut.Open(SERIAL)
             dut.SetAddress(address)
+            If data >= 0 Then dut.Write(CByte(data)) : dut.SetAddress(address)
             Return dut.Read()
         Finally
             dut.Close()
         End Try
     End Function
-
-    Private Shared Sub WriteRegister(ByVal i2cAddress As Integer, ByVal address As Byte, ByVal data As Byte)
-        Dim dut As New PrecisionClkLowLevel
-        dut.CommunicationMode = F32xMCUCommunication.CommunicationModeType.I2C
-        dut.I2C_ADDRESS = i2cAddress
-        Try
-            dut.Open(SERIAL)
-            dut.SetAddress(address)
-            dut.Write(data)
-        Finally
-            dut.Close()
-        End Try
-    End Sub
 
     Private Shared Function NewOperations(ByVal i2cAddress As Integer) As Operations
         Dim ops As New Operations
@@ -63,7 +54,7 @@ Public Class RegisterViewerTests
 
     <Fact>
     Public Sub ReadAllShowsTheChosenDSPLLInHexAndDecimal()
-        WriteRegister(&H6B, 255, &HA7)
+        Register(&H6B, 255, &HA7)
         Using form As RegViewMain = Connected()
             ' DSPLL > D, Read All, Decimal.
             Run(form, "ChangeI2CAddress", "D")
@@ -110,16 +101,16 @@ Public Class RegisterViewerTests
     Public Sub ResetAndICALReachTheRegisters()
         Dim ops As Operations = NewOperations(&H69)
         ops.ResetDevice()
-        Assert.Equal(&H80, ReadRegister(&H69, 136))
+        Assert.Equal(&H80, Register(&H69, 136))
         ops.ICAL()
-        Assert.Equal(&H40, ReadRegister(&H69, 136))
+        Assert.Equal(&H40, Register(&H69, 136))
 
         For i As Integer = 0 To 3
-            WriteRegister(&H68 + i, 136, 0)
+            Register(&H68 + i, 136, 0)
         Next
         ops.ICALAll()
         For i As Integer = 0 To 3
-            Assert.Equal(&H40, ReadRegister(&H68 + i, 136))
+            Assert.Equal(&H40, Register(&H68 + i, 136))
         Next
     End Sub
 
