@@ -26,8 +26,7 @@ namespace MCUInterface
 			try
 			{
 				file = new FileStream(pathname, FileMode.Open);
-				m_bytes = new byte[file.Length];
-				file.Read(m_bytes, 0, (int)file.Length);
+				open(file);
 			}
 			finally
 			{
@@ -38,8 +37,15 @@ namespace MCUInterface
 		{
 			try
 			{
-				m_bytes = new byte[fs.Length];
-				fs.Read(m_bytes, 0, (int)fs.Length);
+				m_bytes = new byte[fs.Length - fs.Position];
+				int total = 0;
+				while(total < m_bytes.Length)
+				{
+					int n = fs.Read(m_bytes, total, m_bytes.Length - total);
+					if(n <= 0) break;
+					total += n;
+				}
+				if(total < m_bytes.Length) Array.Resize(ref m_bytes, total);
 			}
 			finally
 			{
