@@ -862,9 +862,10 @@ namespace MCUInterface
 
     protected void RaiseSendStatusMessageEvent(string message)
     {
-        // The event is raised with no check for subscribers, so at least one handler must be
-        // attached before this is called.
-        this.SendStatusMessage(message);
+        // The event is raised only when at least one handler is attached.
+        SendStatusMessageEventHandler handler = this.SendStatusMessage;
+        if (handler != null)
+            handler(message);
     }
     }
 }
