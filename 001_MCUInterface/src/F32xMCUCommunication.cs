@@ -567,15 +567,17 @@ namespace MCUInterface
         //this gets rid of any leftover bytes so communication can resume after failing
         private byte[] DoATransaction(ref byte[] packet, int numBytesToRead, string methodName, int timeout_ms)
         {
-            // Any failure triggers one close, reopen and resend. A second failure propagates. The
-            // packet is sent again, so the board may receive the command twice.
+            // A USB failure triggers one close, reopen and resend; an error status returned by the
+            // MCU propagates at once. A second failure propagates. The packet is sent again, so the
+            // board may receive the command twice.
             byte[] returnPacket;
             try
             {
                 returnPacket = PerformUSBCommunication(ref packet, numBytesToRead, methodName, timeout_ms);
             }
-            catch
+            catch (Exception err)
             {
+                if ((err is CommunicationException) && (err.Message.IndexOf(": data return failed.") > -1)) throw;
                 //reset the USB communication and try again
                 ResetUSBCommunication(methodName);
                 returnPacket = PerformUSBCommunication(ref packet, numBytesToRead, methodName, timeout_ms);
