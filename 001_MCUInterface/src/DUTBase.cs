@@ -475,7 +475,7 @@ namespace MCUInterface
 
         byte readData;
         int numberOfEmptyRegisters = 0;
-        int numberOfNonEmptyRegisters = 0;
+        int numberOfAllOnesRegisters = 0;
 
         try
         {
@@ -506,12 +506,12 @@ namespace MCUInterface
                 numberOfEmptyRegisters++;
 
             if (readData == 0xFF)
-                numberOfNonEmptyRegisters++;
+                numberOfAllOnesRegisters++;
         }
         if (numberOfEmptyRegisters == readMap.Count)
            throw new CommunicationException("Error while trying to read from the RAM. All the data returned from the map is zeros. Check that the device or the MCU is in a valid state, is connected, or has power. The current register map is not updated; re-read for new data.");
 
-        if (numberOfNonEmptyRegisters == readMap.Count)
+        if (numberOfAllOnesRegisters == readMap.Count)
            throw new CommunicationException("Error while trying to read from the RAM. All the data returned from the map is ones. Check that the device or the MCU is in a valid state, is connected, or has power. The current register map is not updated; re-read for new data.");
 
         // The caller's reference is replaced only after both sanity checks pass.
