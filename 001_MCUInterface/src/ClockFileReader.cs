@@ -340,10 +340,10 @@ namespace MCUInterface
 		public ChannelList GetOutputList(string toBeParsed)
 		{
 			// Same as the input pattern but for OUTPUT and END_OUTPUT blocks.
-			Regex r_inputHeaderString = new Regex("^OUTPUT([^\\000]+?)^END_OUTPUT", RegexOptions.Multiline);
+			Regex r_outputHeaderString = new Regex("^OUTPUT([^\\000]+?)^END_OUTPUT", RegexOptions.Multiline);
 			Regex r_indivString = new Regex("^\\s*([^:]+):\\s*(.+?)$", RegexOptions.Multiline);
 			ChannelList rethashArr = new ChannelList();
-			foreach (Match match in r_inputHeaderString.Matches(toBeParsed))
+			foreach (Match match in r_outputHeaderString.Matches(toBeParsed))
 			{
 				string m_str = match.Result("$1");
 				Dictionary<string, string> rethash = new Dictionary<string, string>();
