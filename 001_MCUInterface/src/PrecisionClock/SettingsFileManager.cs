@@ -45,13 +45,13 @@ namespace PrecisionClock
 		/// Writes the file: the chip, the DSPLL letter and a comment, then every writable setting
 		/// (when there is a register device) and every pin by option name.
 		/// </summary>
-		public void Save2(string dspllLetter, string s)
+		public void Save2(string dspllLetter, string comment)
 		{
 			XmlDocument doc = new XmlDocument();
 			XmlElement root = doc.CreateElement("settingsFile");
 			root.SetAttribute("chip", _chipType.ToString());
 			root.SetAttribute("dspll", dspllLetter);
-			root.SetAttribute("comment", s);
+			root.SetAttribute("comment", comment);
 			doc.AppendChild(root);
 
 			if (_dut != null)
