@@ -116,7 +116,7 @@ namespace MCUInterface
                 throw new CommunicationException("Open: there are no connected USB devices.");
             }
 
-            if ( (numDevices == 0) || ((UInt32)numDevices < deviceNumber) )
+            if ( (numDevices == 0) || (numDevices < deviceNumber) )
             {
                 throw new CommunicationException("Open: this device number is invalid. Either there are no devices connected or the device number is too large.");
             }
@@ -391,7 +391,7 @@ namespace MCUInterface
             // succeeded.
             if (returnedData[1] != portData)
             {
-                throw new CommunicationException("WriteDigitalIOPort: The returned port state does not equal the input port state. input = " + ((byte)portData).ToString("X") + "h return = " + returnedData[1].ToString("X") + "h");
+                throw new CommunicationException("WriteDigitalIOPort: The returned port state does not equal the input port state. input = " + portData.ToString("X") + "h return = " + returnedData[1].ToString("X") + "h");
             }
 
             return returnedData;
@@ -487,7 +487,7 @@ namespace MCUInterface
             int numBytesWritten = 0;
             int numBytesAttemptedToRead = numBytesToRead;
             int status = 0;
-            byte[] incomingPacket = new byte[Convert.ToInt32(numBytesToRead)];
+            byte[] incomingPacket = new byte[numBytesToRead];
 
             if (numBytesToRead < 0)
             {
