@@ -421,8 +421,7 @@ namespace MCUInterface
 			try
 			{
 				reader = new StreamReader(fileName);
-				ArrayList arr = ParseProfileHeader(reader);
-				return arr;
+				return ParseProfileHeader(reader);
 			}
 			catch (Exception e)
 			{

@@ -260,8 +260,7 @@ namespace MCUInterface
             byte[] packet;
             if (optionalPacket == null)
             {
-                byte[] tempP = new byte[4];
-                packet = tempP;
+                packet = new byte[4];
             }
             else
             {
