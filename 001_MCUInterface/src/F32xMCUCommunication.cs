@@ -229,7 +229,7 @@ namespace MCUInterface
             }
 
             //get the controller identifiers
-            byte[] controllerIDBuffer = new byte[256];
+            byte[] controllerIDBuffer = new byte[USBXpress.SI_MAX_DEVICE_STRLEN];
             string[] controllerIDs = new string[numControllers];
             for (uint idCount = 0; idCount < numControllers; idCount++)
             {
