@@ -121,43 +121,43 @@ namespace MCUInterface
 
 		/// <summary>
 		/// Maps a status code returned by any of the SI_ calls above to a readable message. The
-		/// case values repeat the SI_ constants, so a change to one must be mirrored in the other.
+		/// case labels are the SI_ status constants above.
 		/// </summary>
 		public static string GetUSBXpressError(int USBXpressStatus)
 		{
 			switch (USBXpressStatus)
 			{
-				case 0x00:
+				case SI_SUCCESS:
 					return "Success! No USBXpress error";
-				case 0xFF:
+				case SI_DEVICE_NOT_FOUND:
 					return "USBXpress error: Device not found.";
-				case 0x01:
+				case SI_INVALID_HANDLE:
 					return "USBXpress error: Invalid handle.";
-				case 0x02:
+				case SI_READ_ERROR:
 					return "USBXpress error: Read operation failed.";
-				case 0x03:
+				case SI_RX_QUEUE_NOT_READY:
 					return "USBXpress error: There is no data available. The Receive queue is empty.";
-				case 0x04:
+				case SI_WRITE_ERROR:
 					return "USBXpress error: Write operation failed.";
-				case 0x05:
+				case SI_RESET_ERROR:
 					return "USBXpress error: Reset error.";
-				case 0x06:
+				case SI_INVALID_PARAMETER:
 					return "USBXpress error: An invalid parameter was passed to a DLL function.";
-				case 0x07:
+				case SI_INVALID_REQUEST_LENGTH:
 					return "USBXpress error: Invalid request length";
-				case 0x08:
+				case SI_DEVICE_IO_FAILED:
 					return "USBXpress error: Device IO failed. The device may have been removed.";
-				case 0x09:
+				case SI_INVALID_BAUDRATE:
 					return "USBXpress error: Invalid baud rate.";
-				case 0x0A:
+				case SI_FUNCTION_NOT_SUPPORTED:
 					return "USBXpress error: Function not supported for the specified device.";
-				case 0x0B:
+				case SI_GLOBAL_DATA_ERROR:
 					return "USBXpress error: Global data cannot be retrieved. Reload the DLL.";
-				case 0x0C:
+				case SI_SYSTEM_ERROR_CODE:
 					return "USBXpress error: System error in the operating system. See AN169 for more information on how to get the error information.";
-				case 0x0D:
+				case SI_READ_TIMED_OUT:
 					return "USBXpress error: Read timed out.";
-				case 0x0E:
+				case SI_WRITE_TIMED_OUT:
 					return "USBXpress error: Write timed out.";
 			}
 			// Reached for any code outside 0x00-0x0E and 0xFF.
