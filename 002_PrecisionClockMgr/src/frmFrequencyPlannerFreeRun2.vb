@@ -555,8 +555,8 @@ Public Class frmFrequencyPlannerFreeRun2
 
         ' Bandwidths are computed from _planAnswer, so this must follow the With block that fills
         ' it.
-        Dim freqplan As New FrequencyPlanner.LoopBandwidth(_chipType)
-        _planAnswerBW = freqplan.CalculateBandwidths(_planAnswer)
+        Dim loopBW As New FrequencyPlanner.LoopBandwidth(_chipType)
+        _planAnswerBW = loopBW.CalculateBandwidths(_planAnswer)
         rtbAnswer.Text &= Glue.CreateLoopBWAnswer(_chipType, _planAnswerBW)
 
         Dim lr As New FrequencyPlanner.LockRange(_chipType)

@@ -11,7 +11,7 @@ Public Class frmFrequencyPlannerFreeRunApollo
     Private _dieWithPlans(3) As Boolean
     Private _planAnswer(3) As FrequencyPlanner.FrequencyPlanValuesM
     Private _planAnswerBW(3) As FrequencyPlanner.LoopBandwidthValues
-    Private _freeRunMode(3) As String
+    Private _freeRunModeDetails(3) As String
     Private _ctlNC2LS(3) As ctlNCLSWithMath
     Private _nudChoice(3) As NumericUpDown
     Private _freeRunError(3) As Double
@@ -96,7 +96,7 @@ Public Class frmFrequencyPlannerFreeRunApollo
 
     Public ReadOnly Property FreeRunModeDetails() As String()
         Get
-            Return _freeRunMode
+            Return _freeRunModeDetails
         End Get
 
     End Property
@@ -416,7 +416,7 @@ Public Class frmFrequencyPlannerFreeRunApollo
 
         Dim outputList As FrequencyPlanner.FrequencyPlanListFreeRun
         Dim plan As FrequencyPlanner.FrequencyPlanFreeRun
-        Dim modes() As String
+        Dim letters() As String
 
         Dim feedback As String
 
@@ -466,12 +466,12 @@ Public Class frmFrequencyPlannerFreeRunApollo
         End If
 
         ' The letter at index i selects the plans for loop i, "a" for A through "d" for D.
-        modes = {"a", "b", "c", "d"}
+        letters = {"a", "b", "c", "d"}
 
         For i As Integer = 0 To 3
             If _dieWithPlans(i) Then
 
-                _answers(i) = plan.SelectPlansByLetter(outputList, modes(i), useFreqBinning.Checked)
+                _answers(i) = plan.SelectPlansByLetter(outputList, letters(i), useFreqBinning.Checked)
 
                 ' A loop with an empty result list is dropped from _dieWithPlans. From here on,
                 ' the plans page, the results text and callers treat it as not configured.
@@ -490,7 +490,7 @@ Public Class frmFrequencyPlannerFreeRunApollo
     Private Sub WriteResultsText()
         Dim answerBW As FrequencyPlanner.LoopBandwidthValues
         Dim loopbw As FrequencyPlanner.LoopBandwidth
-        Dim panelNames() As String
+        Dim dspllLetters() As String
         Dim lock As FrequencyPlanner.LockRange
         Dim answer As FrequencyPlanner.FrequencyPlanValuesM
         Dim answerS As String
@@ -515,7 +515,7 @@ Public Class frmFrequencyPlannerFreeRunApollo
             End If
         Next i
 
-        panelNames = {"A", "B", "C", "D"}
+        dspllLetters = {"A", "B", "C", "D"}
 
         answerS = ""
 
@@ -528,7 +528,7 @@ Public Class frmFrequencyPlannerFreeRunApollo
         ' use its own result.
         For i = 0 To 3
             If _dieWithPlans(i) Then
-                answerS = answerS & panelNames(i)
+                answerS = answerS & dspllLetters(i)
                 _planAnswerBW(i) = loopbw.CalculateBandwidths(_planAnswer(i))
             End If
         Next i
@@ -543,19 +543,19 @@ Public Class frmFrequencyPlannerFreeRunApollo
                 answer = _planAnswer(i)
                 answerBW = _planAnswerBW(i)
 
-                Me.rtbAnswer.Text += "--- Frequency Plan for DSPLL: " + panelNames(i) + " ---" + vbCrLf + vbCrLf
+                Me.rtbAnswer.Text += "--- Frequency Plan for DSPLL: " + dspllLetters(i) + " ---" + vbCrLf + vbCrLf
                 Me.rtbAnswer.Text += Glue.WriteFreqPlanAnswer(answer, answer.outputRatios, Me.CountInput, Me.CountOutput, False, _chipType)
                 Me.rtbAnswer.Text += Glue.CreateLoopBWAnswer(_chipType, answerBW)
                 Me.rtbAnswer.Text += lock.FindRange(Me.CountInput, Me.CountOutput, answer).ToString
 
                 ' foutActual is in Hz and shown in MHz. foutError is already in ppm.
-                _freeRunMode(i) = "Free Run Mode Details: " & vbCrLf & _
+                _freeRunModeDetails(i) = "Free Run Mode Details: " & vbCrLf & _
                     "  Actual CKOUT1 while in Free Run: " & (_answers(i).Item(j).foutActual / 1000000).ToString("f6") & " MHz" + vbCrLf + _
                     "  Error between Actual and Desired CKOUT1: " & _answers(i).Item(j).foutError.ToString("f6") & " ppm" + vbCrLf + _
                     "  Actual CKOUT1/XA-XB Frequency Ratio: " & _answers(i).Item(j).ratio.ToString("f6") & vbCrLf + vbCrLf
 
                 _freeRunError(i) = _answers(i).Item(j).foutError
-                Me.rtbAnswer.Text += _freeRunMode(i)
+                Me.rtbAnswer.Text += _freeRunModeDetails(i)
 
                 ' Phase offset resolution is written for every chip type except Si5375.
                 If (_chipType <> PrecisionClock.ChipTypeOption.Si5375) Then
@@ -626,7 +626,7 @@ Public Class frmFrequencyPlannerFreeRunApollo
     Private Sub UpdateGrid(ByVal chipNumber As Byte)
 
         Dim i As Integer
-        Dim X(10) As Object
+        Dim rowValues(10) As Object
         Dim table As System.Data.DataTable
 
         ' The designer sets rbPlanA.Checked during InitializeComponent, which raises this handler
@@ -668,21 +668,21 @@ Public Class frmFrequencyPlannerFreeRunApollo
                 ' Rows are numbered from 1 to match the choice boxes. Values are padded strings so
                 ' they right-align in the monospaced grid.
                 For i = 0 To _answers(chipNumber).Count - 1
-                    X(0) = (i + 1).ToString.PadLeft(6, " "c)
-                    X(1) = _answers(chipNumber).Item(i).foutError.ToString("f6").PadLeft(10, " "c)
-                    X(2) = _answers(chipNumber).Item(i).ratio.ToString("f6").PadLeft(10, " "c)
+                    rowValues(0) = (i + 1).ToString.PadLeft(6, " "c)
+                    rowValues(1) = _answers(chipNumber).Item(i).foutError.ToString("f6").PadLeft(10, " "c)
+                    rowValues(2) = _answers(chipNumber).Item(i).ratio.ToString("f6").PadLeft(10, " "c)
                     ' Units are converted for display: xaxbFreq from Hz to MHz, f3 from Hz to kHz,
                     ' fosc from Hz to GHz. For example, fosc 5,000,000,000 Hz is shown as
                     ' 5.000000.
-                    X(3) = (_answers(chipNumber).Item(i).xaxbFreq / 1000000).ToString("f6").PadLeft(12, " "c)
-                    X(4) = (_answers(chipNumber).Item(i).foutActual / 1000000).ToString("f6").PadLeft(12, " "c)
-                    X(5) = (_answers(chipNumber).Item(i).f3 / 1000).ToString("f3").PadLeft(9, " "c)
-                    X(6) = (_answers(chipNumber).Item(i).fosc / 1000000000).ToString("f6").PadLeft(12, " "c)
-                    X(7) = _answers(chipNumber).Item(i).N1.ToString.PadLeft(7, " "c)
-                    X(8) = _answers(chipNumber).Item(i).N2.ToString.PadLeft(9, " "c)
-                    X(9) = _answers(chipNumber).Item(i).N31.ToString.PadLeft(7, " "c)
-                    X(10) = _answers(chipNumber).Item(i).N32.ToString.PadLeft(7, " "c)
-                    table.Rows.Add(X)
+                    rowValues(3) = (_answers(chipNumber).Item(i).xaxbFreq / 1000000).ToString("f6").PadLeft(12, " "c)
+                    rowValues(4) = (_answers(chipNumber).Item(i).foutActual / 1000000).ToString("f6").PadLeft(12, " "c)
+                    rowValues(5) = (_answers(chipNumber).Item(i).f3 / 1000).ToString("f3").PadLeft(9, " "c)
+                    rowValues(6) = (_answers(chipNumber).Item(i).fosc / 1000000000).ToString("f6").PadLeft(12, " "c)
+                    rowValues(7) = _answers(chipNumber).Item(i).N1.ToString.PadLeft(7, " "c)
+                    rowValues(8) = _answers(chipNumber).Item(i).N2.ToString.PadLeft(9, " "c)
+                    rowValues(9) = _answers(chipNumber).Item(i).N31.ToString.PadLeft(7, " "c)
+                    rowValues(10) = _answers(chipNumber).Item(i).N32.ToString.PadLeft(7, " "c)
+                    table.Rows.Add(rowValues)
                 Next i
 
                 dgPlans.DataSource = table

@@ -51,12 +51,12 @@ Partial Public Class frmFrequencyPlannerInexact2
     ''' Load reads _chipType and _allowInexact to build the title and show cbxForceInexact.
     ''' </summary>
     Public WriteOnly Property ChipType() As PrecisionClock.ChipTypeOption
-        Set(ByVal v As PrecisionClock.ChipTypeOption)
+        Set(ByVal value As PrecisionClock.ChipTypeOption)
             ' Cleared first so that only chips that set it below allow inexact mode. Si5351,
             ' Si5365 and any type not listed leave it False. Types not listed also keep the
             ' previous counts and ratio visibility.
             _allowInexact = False
-            Select Case v
+            Select Case value
                 Case PrecisionClock.ChipTypeOption.Si5319
                     _allowInexact = True
                     nudCountInput.Maximum = 1
@@ -193,7 +193,7 @@ Partial Public Class frmFrequencyPlannerInexact2
                     CtlRatioOut5.RatioVisible = True
             End Select
             lblPartNumber.Visible = False
-            _chipType = v
+            _chipType = value
         End Set
     End Property
     Private Sub frmFrequencyPlanner_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

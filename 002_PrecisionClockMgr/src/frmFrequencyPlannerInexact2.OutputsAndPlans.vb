@@ -36,7 +36,7 @@ Partial Public Class frmFrequencyPlannerInexact2
 
         'Next try to get the Exact Mode frequency plan
         'set up the input
-        Dim multList As FrequencyPlanMultiple
+        Dim multiPlanner As FrequencyPlanMultiple
         'build input ratio list
         Dim riList As New RatioList(False)
         riList.SetRatio(2, New Ratio(CtlRatioIn2.RatioNumerator, CtlRatioIn2.RatioDenominator))
@@ -68,11 +68,11 @@ Partial Public Class frmFrequencyPlannerInexact2
         'instead of using CalcMulti class which does the frequency planning with simple fractions,
         'use a new frequency planner based on NEW algorithm, that handles fractional CKUOT clocks ratios,
         'i.e. all real numbers to 1Hz resolution.
-        multList = New FrequencyPlanMultiple
-        multList.N1_MAX_FIND = 10000
-        multList.N2_MAX_FIND = 100
+        multiPlanner = New FrequencyPlanMultiple
+        multiPlanner.N1_MAX_FIND = 10000
+        multiPlanner.N2_MAX_FIND = 100
         Dim chipRange As New Range(_chipType)
-        planList = multList.FindDividers(ctlFreqs.InputFrequencyHz, ctlFreqs.RatioNumerator, ctlFreqs.RatioDenominator, chipRange.UseNarrowband, cbxEnableFSYNC.Checked, riList, roList)
+        planList = multiPlanner.FindDividers(ctlFreqs.InputFrequencyHz, ctlFreqs.RatioNumerator, ctlFreqs.RatioDenominator, chipRange.UseNarrowband, cbxEnableFSYNC.Checked, riList, roList)
 
         ' Any entry means an exact plan exists. Item 0 after Sortf3Ascending is the plan that gets
         ' used, so its choice follows that sort order.

@@ -68,13 +68,13 @@ Public Class frmFrequencyPlannerSi5316
             ' nudFin is in MHz with 6 decimal places, so multiplying by 1e6 gives whole Hz, e.g.
             ' 19.44 becomes 19,440,000.
             Me._answer = planner.FindSolution(CType(Me.nudFin.Value * 1000000D, Int64))
-            Dim blw As FrequencyPlanner.LoopBandwidth = New FrequencyPlanner.LoopBandwidth(PrecisionClock.ChipTypeOption.Si5316)
-            Me._bwAnswer = blw.CalculateBandwidths(Me._answer)
+            Dim lBW As FrequencyPlanner.LoopBandwidth = New FrequencyPlanner.LoopBandwidth(PrecisionClock.ChipTypeOption.Si5316)
+            Me._bwAnswer = lBW.CalculateBandwidths(Me._answer)
             Me.rtbResults.Text = _answer.ToString + Glue.CreateLoopBWAnswer(PrecisionClock.ChipTypeOption.Si5316, Me._bwAnswer)
 
-            Dim ans As FrequencyPlanner.LockRange = New FrequencyPlanner.LockRange(PrecisionClock.ChipTypeOption.Si5316)
+            Dim lr As FrequencyPlanner.LockRange = New FrequencyPlanner.LockRange(PrecisionClock.ChipTypeOption.Si5316)
             With Me.rtbResults
-                .Text = .Text + ans.FindRange(Me._answer).ToString
+                .Text = .Text + lr.FindRange(Me._answer).ToString
             End With
 
         Catch ex As System.Exception

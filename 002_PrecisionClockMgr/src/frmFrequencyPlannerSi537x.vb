@@ -397,7 +397,7 @@ SkipToHere:
     Private Function RunFreqPlan() As frmFrequencyPlannerSi537x.FreqPlanResponse
         Dim errStr As String = ""
         Dim ans As FrequencyPlanner.Status
-        Dim ans2() As FrequencyPlanner.FrequencyPlanValuesM
+        Dim exactPlans() As FrequencyPlanner.FrequencyPlanValuesM
         ans = FrequencyPlanner.Range.IsValidInputFrequency(_chipType, False, ctlFreqs.InputFrequencyHz)
         ' Only CKIN1 and CKOUT1 are validated (order 1). Because both counts have a minimum of 1,
         ' any failure on them is always reported.
@@ -414,12 +414,12 @@ SkipToHere:
         End If
         ' Nothing means no exact divider plan was found, and the caller then moves to the inexact
         ' search. Otherwise the returned array is indexed by die, 0 to 3.
-        ans2 = FrequencyPlanner.FrequencyPlanInexact.RunApolloFindDividers(ctlFreqs.InputFrequencyHz, ctlFreqs.RatioNumerator, ctlFreqs.RatioDenominator, _dieWithPlans)
-        If ans2 Is Nothing Then
+        exactPlans = FrequencyPlanner.FrequencyPlanInexact.RunApolloFindDividers(ctlFreqs.InputFrequencyHz, ctlFreqs.RatioNumerator, ctlFreqs.RatioDenominator, _dieWithPlans)
+        If exactPlans Is Nothing Then
             Return FreqPlanResponse.UseInexactMode
         End If
 
-        _planAnswer = ans2
+        _planAnswer = exactPlans
 
         If nudCountInput.Value > 1 Then
             For i As Integer = 0 To 3
@@ -495,16 +495,16 @@ SkipToHere:
             ' holds the search results.
             j = _nudChoice(i).Value - 1
             If _dieWithPlans(i) Then
-                Dim x As FrequencyPlanner.FrequencyPlanValuesM
-                x = _planAnswer(i)
+                Dim plan As FrequencyPlanner.FrequencyPlanValuesM
+                plan = _planAnswer(i)
                 ans = _planAnswerBW(i)
                 rtbAnswer.Text &= "--- Frequency Plan for DSPLL: " & devLetter(i) & " ---" & vbCrLf & vbCrLf
-                rtbAnswer.Text &= Glue.WriteFreqPlanAnswer(x, x.outputRatios, nudCountInput.Value, nudCountOutput.Value, False, _chipType)
+                rtbAnswer.Text &= Glue.WriteFreqPlanAnswer(plan, plan.outputRatios, nudCountInput.Value, nudCountOutput.Value, False, _chipType)
                 rtbAnswer.Text &= Glue.CreateLoopBWAnswer(_chipType, ans)
-                rtbAnswer.Text &= lr.FindRange(nudCountInput.Value, nudCountOutput.Value, x).ToString
+                rtbAnswer.Text &= lr.FindRange(nudCountInput.Value, nudCountOutput.Value, plan).ToString
                 ' The phase offset resolution line is written for every chip type except Si5374.
                 If _chipType <> PrecisionClock.ChipTypeOption.Si5374 Then
-                    rtbAnswer.Text &= Glue.WritePhaseOffsetResolution(x.N1_HS, x.fosc)
+                    rtbAnswer.Text &= Glue.WritePhaseOffsetResolution(plan.N1_HS, plan.fosc)
                 End If
                 If _useInexactMode Then
                     ' foutActual is in Hz and is shown in MHz with six decimals. foutError is
