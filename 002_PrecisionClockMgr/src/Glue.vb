@@ -537,7 +537,7 @@ Public Class Glue
         Dim sI As settingType = dut.GetSettingInformation(type.ToString)
         ctl.ControlText = sI.name.ToString
         Dim toolTip As String = sI.longName.ToString & " (Register " & sI.GetregisterAt(0).addr.ToString & ")"
-        If sI.HasgeneralDescription Then toolTip &= " - " & CStr(sI.generalDescription.ToString)
+        If sI.HasgeneralDescription Then toolTip &= " - " & sI.generalDescription.ToString
         ctl.ControlToolTip = toolTip
 
         If sI.optionInformationCount > 0 Then
@@ -559,7 +559,7 @@ Public Class Glue
         Dim pI As pinDescriptionType = dutPin.GetPinDescription(type)
         ctl.ControlText = pI.name.ToString
         Dim toolTip As String = pI.longName.ToString
-        If pI.HasgeneralDescription Then toolTip &= " - " & CStr(pI.generalDescription.ToString)
+        If pI.HasgeneralDescription Then toolTip &= " - " & pI.generalDescription.ToString
         ctl.ControlToolTip = toolTip
 
         If pI.pinOptionCount > 0 Then
@@ -581,21 +581,21 @@ Public Class Glue
         Dim sI As settingType = dut.GetSettingInformation(type.ToString)
         ctl.ControlText = sI.name.ToString
         Dim toolTip As String = sI.longName.ToString & " (Register " & sI.GetregisterAt(0).addr.ToString & ")"
-        If sI.HasgeneralDescription Then toolTip &= " - " & CStr(sI.generalDescription.ToString)
+        If sI.HasgeneralDescription Then toolTip &= " - " & sI.generalDescription.ToString
         ctl.ControlToolTip = toolTip
     End Sub
     Public Sub LoadControl(type As PrecisionClockSettingType, ByRef ctl As CheckBox, ByRef tt As ToolTip)
         Dim sI As settingType = dut.GetSettingInformation(type.ToString)
         ctl.Text = sI.name.ToString
         Dim toolTip As String = sI.longName.ToString & " (Register " & sI.GetregisterAt(0).addr.ToString & ")"
-        If sI.HasgeneralDescription Then toolTip &= " - " & CStr(sI.generalDescription.ToString)
+        If sI.HasgeneralDescription Then toolTip &= " - " & sI.generalDescription.ToString
         tt.SetToolTip(ctl, toolTip)
     End Sub
     Public Sub LoadControl(type As PrecisionClockSettingType, ByRef ctl As LEDControl)
         Dim sI As settingType = dut.GetSettingInformation(type.ToString)
         ctl.LEDText = sI.name.ToString
         Dim toolTip As String = sI.longName.ToString & " (Register " & sI.GetregisterAt(0).addr.ToString & ")"
-        If sI.HasgeneralDescription Then toolTip &= " - " & CStr(sI.generalDescription.ToString)
+        If sI.HasgeneralDescription Then toolTip &= " - " & sI.generalDescription.ToString
         ctl.LEDToolTipText = toolTip
     End Sub
     Public Sub LoadControlPin(type As String, ByRef ctl As LEDControl)
@@ -603,7 +603,7 @@ Public Class Glue
 
         ctl.LEDText = pI.name.ToString
         Dim toolTip As String = pI.longName.ToString
-        If pI.HasgeneralDescription Then toolTip &= " - " & CStr(pI.generalDescription.ToString)
+        If pI.HasgeneralDescription Then toolTip &= " - " & pI.generalDescription.ToString
         ctl.LEDToolTipText = toolTip
     End Sub
     Public Sub SetFreqPlanInDevice()

@@ -94,8 +94,8 @@ Partial Public Class frmFrequencyPlannerInexact2
             ElseIf cbxEnableFSYNC.Checked Then
                 MakePanelVisible(PanelOption.Ckinrate)
                 ' Both rate panels get the frame sync output frequency in whole Hz.
-                Me.ckinrate3.SetFsout(CLng(_planAnswer.fout5))
-                Me.ckinrate4.SetFsout(CLng(_planAnswer.fout5))
+                Me.ckinrate3.SetFsout(_planAnswer.fout5)
+                Me.ckinrate4.SetFsout(_planAnswer.fout5)
 
                 ' False means Back from Results does not lead to the Outputs panel.
                 _cameFromExactMode = False
