@@ -786,11 +786,8 @@ Public Class Glue
         Dim CKIN3 As String = WriteMHz(True, 3, planAnswer.fin3)
         Dim CKIN4 As String = WriteMHz(True, 4, planAnswer.fin4)
 
-        'Text Information
-        Dim fosc_text As String = "fosc: "
-
         'Assign text to variables
-        Dim fosc As String = fosc_text & (planAnswer.fosc / 1000000000).ToString("f6") & " GHz" & vbCrLf & vbCrLf
+        Dim fosc As String = "fosc: " & (planAnswer.fosc / 1000000000).ToString("f6") & " GHz" & vbCrLf & vbCrLf
         Dim ckout1_to_ckin1_text As String = "  CKOUT1 to CKIN1: " & planAnswer.ReduceCKOUTtoCKINRatio.ToString & vbCrLf
         Dim ckout2_to_ckout1_text As String = "  CKOUT2 to CKOUT1: " & outputRatios.GetRatio(2).ToString & vbCrLf
         Dim ckout3_to_ckout1_text As String = "  CKOUT3 to CKOUT1: " & outputRatios.GetRatio(3).ToString & vbCrLf

@@ -230,8 +230,7 @@ Partial Public Class frmFrequencyPlannerInexact2
             table.Columns.Add("N1", GetType(String))
             table.Columns.Add("N2", GetType(String))
             table.Columns.Add("N3", GetType(String))
-            Dim firstRow As Integer = 0
-            For i As Integer = firstRow To _answers.Count - 1
+            For i As Integer = 0 To _answers.Count - 1
                 ' Every column holds right-padded text in a String column, so the values line up
                 ' in the grid.
                 rowValues(0) = (i + 1).ToString().PadLeft(6, " "c)

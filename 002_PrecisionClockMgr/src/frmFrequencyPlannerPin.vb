@@ -161,7 +161,6 @@ Public Class frmFrequencyPlannerPin
     Private Sub btnNextIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextIn.Click
         Dim fp As New FrequencyPlanPin(_chipType = ChipTypeOption._8A34042 Or _chipType = ChipTypeOption._8A34045)
         Dim f As Long
-        Dim sIndex As Integer
 
         ' The list box was filled in the same order as _inputFreqList, so the selected index maps
         ' straight back to the value in Hz.
@@ -170,7 +169,7 @@ Public Class frmFrequencyPlannerPin
 
         lbxOutputFreqs.Items.Clear()
         For i As Integer = 0 To _freqPlans.Count - 1
-            sIndex = lbxOutputFreqs.Items.Add((CType(_freqPlans(i), FrequencyPlanValuesPin).fout / 1000000).ToString("f6"))
+            lbxOutputFreqs.Items.Add((CType(_freqPlans(i), FrequencyPlanValuesPin).fout / 1000000).ToString("f6"))
         Next
         ' Same assumption as the input list: an empty plan list makes this line throw.
         lbxOutputFreqs.SelectedIndex = 0
@@ -184,7 +183,6 @@ Public Class frmFrequencyPlannerPin
         Dim lb As LoopBandwidth
         Dim lr As LockRange
         Dim div34 As Div34
-        Dim msg As Exception
 
         rtbAnswer.Text = ""
 
@@ -216,9 +214,8 @@ Public Class frmFrequencyPlannerPin
             ' This line is reached only when every calculation above completed without throwing.
             btnOk.Enabled = True
         Catch ex As Exception
-            msg = ex
             ' This replaces the whole text, including the plan already written above.
-            rtbAnswer.Text = "No answer is available for the provided inputs. " & msg.Message
+            rtbAnswer.Text = "No answer is available for the provided inputs. " & ex.Message
         End Try
 
         MakePanelVisible(PanelOption.Results)
