@@ -150,7 +150,7 @@ Public Class frmFrequencyPlannerFreeRunApollo
 
         Dim i As Integer
 
-        Me.Text = "Si537x DSPLLsim: Free Run Mode Frequency Planner for " + PrecisionClockEVB.Identifier.GetApolloString(_chipType)
+        Me.Text = FORM_TITLE + " for " + PrecisionClockEVB.Identifier.GetApolloString(_chipType)
 
         cbxFreqRange.Items.Add("109 to 125.5 MHz")
         cbxFreqRange.Items.Add("37 to 41 MHz")

@@ -200,7 +200,7 @@ Partial Public Class frmFrequencyPlannerInexact2
         Me.CenterToParent()
         cbxXaXbFreqRange.Visible = False
         lblXaXbFreq.Visible = False
-        Me.Text = "DSPLLsim: Frequency Planner for " & _chipType.ToString()
+        Me.Text = FORM_TITLE & " for " & _chipType.ToString()
         cbxEnableUniqueFosc.Visible = False
         ' Binds the rate controls to channels 3 and 4, which are used for CKIN3 and CKIN4 when
         ' FSYNC is on.

@@ -357,7 +357,7 @@ SkipToHere:
 
     Private Sub frmFrequencyPlannerSi537x_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.CenterToParent()
-        Me.Text = "Si537x DSPLLsim: Frequency Planner for " & PrecisionClockEVB.Identifier.GetApolloString(_chipType)
+        Me.Text = FORM_TITLE & " for " & PrecisionClockEVB.Identifier.GetApolloString(_chipType)
         cbxXaXbFreqRange.Items.Add("Range: 109 to 125.5 MHz")
         cbxXaXbFreqRange.Items.Add("Range: 37 to 41 MHz")
         cbxXaXbFreqRange.SelectedIndex = 0
