@@ -135,29 +135,15 @@ Partial Public Class frmFrequencyPlannerInexact2
                 If chipRange.UseNarrowband Then
                     rtbAnswer.Text = "No answer is available for the provided inputs. " _
                     & vbCrLf & vbCrLf _
-                    & "The most common cause of not being able to find a solution is that all potential solutions would require an" _
-                    & " F3 that is below 2 kHz.  F3 is defined to be the frequency at the phase comparator and" _
-                    & " it is equal to the input clock frequency divided by the N3 divider.  If the output-to-input frequency" _
-                    & " ratio is comprised of large mutually prime numbers, F3 is forced to be low in value." _
-                    & " The lower bound for F3 is 2 kHz, so DSPLLsim will not list any solutions with F3 less than 2 kHz." _
+                    & NO_PLAN_MSG _
                     & vbCrLf & vbCrLf _
-                    & "Another potential issue is that the frequency resolution of CKIN is limited to 1 Hz.  Entering an input" _
-                    & " frequency to with more than 1 Hz resolution will cause DSPLLsim to not find a solution.  This can be" _
-                    & " avoided by rounding the entered value of CKIN to within 1 Hz, while keeping the exact desired input to" _
-                    & " output frequency ratio.  Note that there is no loss of precision or accuracy using this technique."
+                    & NO_PLAN_MSG2
                 Else
                     rtbAnswer.Text = "No answer is available for the provided inputs. " _
                     & vbCrLf & vbCrLf _
-                    & "The most common cause of not being able to find a solution is that all potential solutions would require an" _
-                    & " f3 that is below 10 MHz.  f3 is defined to be the frequency at the phase comparator and" _
-                    & " it is equal to the input clock frequency divided by the N3 divider.  If the output-to-input frequency" _
-                    & " ratio is comprised of large mutually prime numbers, f3 is forced to be low in value." _
-                    & " For wideband parts, the lower bound for f3 is 10 MHz; so DSPLLsim will not list any solutions with f3 less than 10 MHz." _
+                    & NO_PLAN_MSG_WB _
                     & vbCrLf & vbCrLf _
-                    & "Another potential issue is that the frequency resolution of CKIN is limited to 1 Hz.  Entering an input" _
-                    & " frequency to with more than 1 Hz resolution will cause DSPLLsim to not find a solution.  This can be" _
-                    & " avoided by rounding the entered value of CKIN to within 1 Hz, while keeping the exact desired input to" _
-                    & " output frequency ratio.  Note that there is no loss of precision or accuracy using this technique."
+                    & NO_PLAN_MSG2_WB
                 End If
                 MakePanelVisible(PanelOption.Results)
                 ' True means Back from this no-solution result returns to the Outputs panel.
