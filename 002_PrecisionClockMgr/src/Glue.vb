@@ -537,7 +537,7 @@ Public Class Glue
         Dim sI As settingType = dut.GetSettingInformation(type.ToString)
         ctl.ControlText = sI.name.ToString
         Dim toolTip As String = sI.longName.ToString & " (Register " & sI.GetregisterAt(0).addr.ToString & ")"
-        If sI.HasgeneralDescription Then toolTip &= " - " & CStr(sI.generalDescription.ToString)
+        If sI.HasgeneralDescription Then toolTip &= " - " & sI.generalDescription.ToString
         ctl.ControlToolTip = toolTip
 
         If sI.optionInformationCount > 0 Then
@@ -559,7 +559,7 @@ Public Class Glue
         Dim pI As pinDescriptionType = dutPin.GetPinDescription(type)
         ctl.ControlText = pI.name.ToString
         Dim toolTip As String = pI.longName.ToString
-        If pI.HasgeneralDescription Then toolTip &= " - " & CStr(pI.generalDescription.ToString)
+        If pI.HasgeneralDescription Then toolTip &= " - " & pI.generalDescription.ToString
         ctl.ControlToolTip = toolTip
 
         If pI.pinOptionCount > 0 Then
@@ -581,21 +581,21 @@ Public Class Glue
         Dim sI As settingType = dut.GetSettingInformation(type.ToString)
         ctl.ControlText = sI.name.ToString
         Dim toolTip As String = sI.longName.ToString & " (Register " & sI.GetregisterAt(0).addr.ToString & ")"
-        If sI.HasgeneralDescription Then toolTip &= " - " & CStr(sI.generalDescription.ToString)
+        If sI.HasgeneralDescription Then toolTip &= " - " & sI.generalDescription.ToString
         ctl.ControlToolTip = toolTip
     End Sub
     Public Sub LoadControl(type As PrecisionClockSettingType, ByRef ctl As CheckBox, ByRef tt As ToolTip)
         Dim sI As settingType = dut.GetSettingInformation(type.ToString)
         ctl.Text = sI.name.ToString
         Dim toolTip As String = sI.longName.ToString & " (Register " & sI.GetregisterAt(0).addr.ToString & ")"
-        If sI.HasgeneralDescription Then toolTip &= " - " & CStr(sI.generalDescription.ToString)
+        If sI.HasgeneralDescription Then toolTip &= " - " & sI.generalDescription.ToString
         tt.SetToolTip(ctl, toolTip)
     End Sub
     Public Sub LoadControl(type As PrecisionClockSettingType, ByRef ctl As LEDControl)
         Dim sI As settingType = dut.GetSettingInformation(type.ToString)
         ctl.LEDText = sI.name.ToString
         Dim toolTip As String = sI.longName.ToString & " (Register " & sI.GetregisterAt(0).addr.ToString & ")"
-        If sI.HasgeneralDescription Then toolTip &= " - " & CStr(sI.generalDescription.ToString)
+        If sI.HasgeneralDescription Then toolTip &= " - " & sI.generalDescription.ToString
         ctl.LEDToolTipText = toolTip
     End Sub
     Public Sub LoadControlPin(type As String, ByRef ctl As LEDControl)
@@ -603,7 +603,7 @@ Public Class Glue
 
         ctl.LEDText = pI.name.ToString
         Dim toolTip As String = pI.longName.ToString
-        If pI.HasgeneralDescription Then toolTip &= " - " & CStr(pI.generalDescription.ToString)
+        If pI.HasgeneralDescription Then toolTip &= " - " & pI.generalDescription.ToString
         ctl.LEDToolTipText = toolTip
     End Sub
     Public Sub SetFreqPlanInDevice()
@@ -786,11 +786,8 @@ Public Class Glue
         Dim CKIN3 As String = WriteMHz(True, 3, planAnswer.fin3)
         Dim CKIN4 As String = WriteMHz(True, 4, planAnswer.fin4)
 
-        'Text Information
-        Dim fosc_text As String = "fosc: "
-
         'Assign text to variables
-        Dim fosc As String = fosc_text & (planAnswer.fosc / 1000000000).ToString("f6") & " GHz" & vbCrLf & vbCrLf
+        Dim fosc As String = "fosc: " & (planAnswer.fosc / 1000000000).ToString("f6") & " GHz" & vbCrLf & vbCrLf
         Dim ckout1_to_ckin1_text As String = "  CKOUT1 to CKIN1: " & planAnswer.ReduceCKOUTtoCKINRatio.ToString & vbCrLf
         Dim ckout2_to_ckout1_text As String = "  CKOUT2 to CKOUT1: " & outputRatios.GetRatio(2).ToString & vbCrLf
         Dim ckout3_to_ckout1_text As String = "  CKOUT3 to CKOUT1: " & outputRatios.GetRatio(3).ToString & vbCrLf

@@ -36,7 +36,7 @@ Partial Public Class frmFrequencyPlannerInexact2
 
         'Next try to get the Exact Mode frequency plan
         'set up the input
-        Dim multList As FrequencyPlanMultiple
+        Dim multiPlanner As FrequencyPlanMultiple
         'build input ratio list
         Dim riList As New RatioList(False)
         riList.SetRatio(2, New Ratio(CtlRatioIn2.RatioNumerator, CtlRatioIn2.RatioDenominator))
@@ -68,11 +68,11 @@ Partial Public Class frmFrequencyPlannerInexact2
         'instead of using CalcMulti class which does the frequency planning with simple fractions,
         'use a new frequency planner based on NEW algorithm, that handles fractional CKUOT clocks ratios,
         'i.e. all real numbers to 1Hz resolution.
-        multList = New FrequencyPlanMultiple
-        multList.N1_MAX_FIND = 10000
-        multList.N2_MAX_FIND = 100
+        multiPlanner = New FrequencyPlanMultiple
+        multiPlanner.N1_MAX_FIND = 10000
+        multiPlanner.N2_MAX_FIND = 100
         Dim chipRange As New Range(_chipType)
-        planList = multList.FindDividers(ctlFreqs.InputFrequencyHz, ctlFreqs.RatioNumerator, ctlFreqs.RatioDenominator, chipRange.UseNarrowband, cbxEnableFSYNC.Checked, riList, roList)
+        planList = multiPlanner.FindDividers(ctlFreqs.InputFrequencyHz, ctlFreqs.RatioNumerator, ctlFreqs.RatioDenominator, chipRange.UseNarrowband, cbxEnableFSYNC.Checked, riList, roList)
 
         ' Any entry means an exact plan exists. Item 0 after Sortf3Ascending is the plan that gets
         ' used, so its choice follows that sort order.
@@ -94,8 +94,8 @@ Partial Public Class frmFrequencyPlannerInexact2
             ElseIf cbxEnableFSYNC.Checked Then
                 MakePanelVisible(PanelOption.Ckinrate)
                 ' Both rate panels get the frame sync output frequency in whole Hz.
-                Me.ckinrate3.SetFsout(CLng(_planAnswer.fout5))
-                Me.ckinrate4.SetFsout(CLng(_planAnswer.fout5))
+                Me.ckinrate3.SetFsout(_planAnswer.fout5)
+                Me.ckinrate4.SetFsout(_planAnswer.fout5)
 
                 ' False means Back from Results does not lead to the Outputs panel.
                 _cameFromExactMode = False
@@ -135,29 +135,15 @@ Partial Public Class frmFrequencyPlannerInexact2
                 If chipRange.UseNarrowband Then
                     rtbAnswer.Text = "No answer is available for the provided inputs. " _
                     & vbCrLf & vbCrLf _
-                    & "The most common cause of not being able to find a solution is that all potential solutions would require an" _
-                    & " F3 that is below 2 kHz.  F3 is defined to be the frequency at the phase comparator and" _
-                    & " it is equal to the input clock frequency divided by the N3 divider.  If the output-to-input frequency" _
-                    & " ratio is comprised of large mutually prime numbers, F3 is forced to be low in value." _
-                    & " The lower bound for F3 is 2 kHz, so DSPLLsim will not list any solutions with F3 less than 2 kHz." _
+                    & NO_PLAN_MSG _
                     & vbCrLf & vbCrLf _
-                    & "Another potential issue is that the frequency resolution of CKIN is limited to 1 Hz.  Entering an input" _
-                    & " frequency to with more than 1 Hz resolution will cause DSPLLsim to not find a solution.  This can be" _
-                    & " avoided by rounding the entered value of CKIN to within 1 Hz, while keeping the exact desired input to" _
-                    & " output frequency ratio.  Note that there is no loss of precision or accuracy using this technique."
+                    & NO_PLAN_MSG2
                 Else
                     rtbAnswer.Text = "No answer is available for the provided inputs. " _
                     & vbCrLf & vbCrLf _
-                    & "The most common cause of not being able to find a solution is that all potential solutions would require an" _
-                    & " f3 that is below 10 MHz.  f3 is defined to be the frequency at the phase comparator and" _
-                    & " it is equal to the input clock frequency divided by the N3 divider.  If the output-to-input frequency" _
-                    & " ratio is comprised of large mutually prime numbers, f3 is forced to be low in value." _
-                    & " For wideband parts, the lower bound for f3 is 10 MHz; so DSPLLsim will not list any solutions with f3 less than 10 MHz." _
+                    & NO_PLAN_MSG_WB _
                     & vbCrLf & vbCrLf _
-                    & "Another potential issue is that the frequency resolution of CKIN is limited to 1 Hz.  Entering an input" _
-                    & " frequency to with more than 1 Hz resolution will cause DSPLLsim to not find a solution.  This can be" _
-                    & " avoided by rounding the entered value of CKIN to within 1 Hz, while keeping the exact desired input to" _
-                    & " output frequency ratio.  Note that there is no loss of precision or accuracy using this technique."
+                    & NO_PLAN_MSG2_WB
                 End If
                 MakePanelVisible(PanelOption.Results)
                 ' True means Back from this no-solution result returns to the Outputs panel.
@@ -230,8 +216,7 @@ Partial Public Class frmFrequencyPlannerInexact2
             table.Columns.Add("N1", GetType(String))
             table.Columns.Add("N2", GetType(String))
             table.Columns.Add("N3", GetType(String))
-            Dim firstRow As Integer = 0
-            For i As Integer = firstRow To _answers.Count - 1
+            For i As Integer = 0 To _answers.Count - 1
                 ' Every column holds right-padded text in a String column, so the values line up
                 ' in the grid.
                 rowValues(0) = (i + 1).ToString().PadLeft(6, " "c)
