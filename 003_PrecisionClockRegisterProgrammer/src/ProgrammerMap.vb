@@ -205,7 +205,7 @@ Public Class ProgrammerMap
         Dim reader As StreamReader = Nothing
         Dim line As String = ""
         Dim row(3) As Object
-        Dim address As Byte
+        Dim writeVal As Byte
 
         If File.Exists(fileName) Then
             table.Rows.Clear()
@@ -236,17 +236,17 @@ Public Class ProgrammerMap
                         Throw New IOException("The file is not formatted correctly! Line = " + line)
                     Else
                         'parse the value
-                        Dim addressStr As String = lineParts(1).Substring(0, lineParts(1).IndexOf("h"))
+                        Dim writeValStr As String = lineParts(1).Substring(0, lineParts(1).IndexOf("h"))
                         ' The value text runs up to the first lowercase "h", so "0Ah" gives 0x0A.
                         ' A line with no lowercase "h" makes Substring throw, and that is reported
                         ' below as a badly formatted line.
-                        address = Byte.Parse(addressStr, Globalization.NumberStyles.HexNumber)
+                        writeVal = Byte.Parse(writeValStr, Globalization.NumberStyles.HexNumber)
 
                         'put the arguments into the DataTable
                         row(0) = lineParts(0) 'add the register being written
                         ' Hex drops leading zeros, so "0Ah" is stored as "A". Write later parses
                         ' this column back as hex.
-                        row(1) = Hex(address) 'add the value written
+                        row(1) = Hex(writeVal) 'add the value written
                         row(2) = -1
                         row(3) = ""
                         ' Values go in by position, so the table must have its columns in the
