@@ -1159,40 +1159,40 @@ Public Class frmMain
         Dim versionMsg As String = "MCU Firmware Version: "
         Dim CPLDCodeVerMsg As String = "CPLD Build: "
         Dim boardMsg As String = "EVB Type: "
-        Dim photoMsg As String = ""
+        Dim details As String = ""
 
         Try
             serialNumMsg &= Identifier.Query(CType(_glue(_curr).dutPin, DUTBasePin).SerialNumber, Identifier.QueryTypeOption.QuerySerialNumber) & vbCrLf
         Catch ex As Exception
             serialNumMsg &= "not available" & vbCrLf
-            photoMsg &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
+            details &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
         End Try
 
         Try
             versionMsg &= Identifier.Query(CType(_glue(_curr).dutPin, DUTBasePin).SerialNumber, Identifier.QueryTypeOption.QueryVersion) & vbCrLf
         Catch ex As Exception
             versionMsg &= "not available" & vbCrLf
-            photoMsg &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
+            details &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
         End Try
 
         Try
             CPLDCodeVerMsg &= Identifier.Query(CType(_glue(_curr).dutPin, DUTBasePin).SerialNumber, Identifier.QueryTypeOption.QueryCPLDCode) & vbCrLf
         Catch ex As Exception
             CPLDCodeVerMsg &= "not available" & vbCrLf
-            photoMsg &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
+            details &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
         End Try
 
         Try
             boardMsg &= Identifier.Query(CType(_glue(_curr).dutPin, DUTBasePin).SerialNumber, Identifier.QueryTypeOption.QueryBoard) & vbCrLf
         Catch ex As Exception
             boardMsg &= "not available" & vbCrLf
-            photoMsg &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
+            details &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
         End Try
 
-        If photoMsg.Length = 0 Then
+        If details.Length = 0 Then
             MakeMsgBox(serialNumMsg & versionMsg & CPLDCodeVerMsg & boardMsg)
         Else
-            MakeMsgBox(serialNumMsg & versionMsg & CPLDCodeVerMsg & boardMsg, photoMsg)
+            MakeMsgBox(serialNumMsg & versionMsg & CPLDCodeVerMsg & boardMsg, details)
         End If
 
     End Sub
