@@ -58,10 +58,10 @@ Public Class frmLoadFile
         ' Lets the status text repaint before the blocking parse and device calls.
         Application.DoEvents()
 
-        Dim frmMapfile As New MCUInterface.ClockFileReader()
+        Dim parser As New MCUInterface.ClockFileReader()
         Dim regMapsCollection As ArrayList
         Try
-            regMapsCollection = frmMapfile.ParseMultipleRegMapSections(_fileName)
+            regMapsCollection = parser.ParseMultipleRegMapSections(_fileName)
             ' Exactly four profiles are required. Profile ii goes to the device at address base +
             ' ii.
             If regMapsCollection.Count <> 4 Then
