@@ -62,14 +62,14 @@ Public Class cltSi5368General : Implements ISettingControl
 
     Public Sub LoadBWSELOptions()
         ' Sixteen entries cover BWSEL_REG values 0 through 15.
-        Dim bw As Integer = 16
+        Dim bwselCount As Integer = 16
 
         Dim index As Integer
         Dim s As ChipConfiguration.settingType
         Dim detlTip As String
         Dim k As Integer
         If _glue(_curr).planAnswerBW Is Nothing Then
-            For index = 0 To bw - 1
+            For index = 0 To bwselCount - 1
                 cbxLoopBandwidth.AddItem("BWSEL_REG = " & index.ToString)
             Next
 
@@ -80,24 +80,24 @@ Public Class cltSi5368General : Implements ISettingControl
             ' All 16 slots are first filled as out of range so that each item's index equals its
             ' BWSEL_REG value; the plan's valid values then overwrite only their own slot.
             ' SelectedIndex is written straight to the register, so this layout must hold.
-            For k = 0 To bw - 1
+            For k = 0 To bwselCount - 1
                 cbxLoopBandwidth.AddItem("Out of range (BWSEL_REG = " & k.ToString & ")")
             Next
 
             If Not _glue(_curr).planAnswerBW Is Nothing Then
-                Dim shortFlov As Integer
-                Dim totalPosiblePLLs As Double
+                Dim bwsel As Integer
+                Dim bandwidth As Double
                 For index = 0 To _glue(_curr).planAnswerBW.Count - 1
-                    shortFlov = _glue(_curr).planAnswerBW.GetkItem(index)
+                    bwsel = _glue(_curr).planAnswerBW.GetkItem(index)
                     ' Si5334D and none show whole Hz, so 1500 Hz gives "1500 Hz". Other chips show
                     ' kHz with two decimals, giving "1.50kHz".
                     If _glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5334D Or _glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.none Then
-                        totalPosiblePLLs = _glue(_curr).planAnswerBW.Get_f3dB_ByK(shortFlov)
-                        cbxLoopBandwidth.ControlItem(shortFlov) = totalPosiblePLLs.ToString("f0") & " Hz (BWSEL_REG = " & shortFlov.ToString & ")"
+                        bandwidth = _glue(_curr).planAnswerBW.Get_f3dB_ByK(bwsel)
+                        cbxLoopBandwidth.ControlItem(bwsel) = bandwidth.ToString("f0") & " Hz (BWSEL_REG = " & bwsel.ToString & ")"
 
                     Else
-                        totalPosiblePLLs = _glue(_curr).planAnswerBW.Get_f3dB_ByK(shortFlov) / 1000.0
-                        cbxLoopBandwidth.ControlItem(shortFlov) = totalPosiblePLLs.ToString("f2") & "kHz (BWSEL_REG = " & shortFlov.ToString & ")"
+                        bandwidth = _glue(_curr).planAnswerBW.Get_f3dB_ByK(bwsel) / 1000.0
+                        cbxLoopBandwidth.ControlItem(bwsel) = bandwidth.ToString("f2") & "kHz (BWSEL_REG = " & bwsel.ToString & ")"
                     End If
 
                 Next index
