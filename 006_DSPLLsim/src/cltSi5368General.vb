@@ -209,16 +209,16 @@ Public Class cltSi5368General : Implements ISettingControl
                     numFine.Enabled = True
                     lblFlatResVal.Text = ""
                 Else
-                    Dim ROWS As FrequencyPlanner.FineLatencyValues
+                    Dim flatRow As FrequencyPlanner.FineLatencyValues
                     Try
                         ' The FLAT row is chosen by the current BWSEL selection, so BWSEL must be
                         ' set before FLAT is read. If the lookup fails, the Catch disables
                         ' numFine.
-                        ROWS = flatTable.FineLatencyTable.GetItem(cbxLoopBandwidth.SelectedIndex)
-                        numFine.ControlValue = FrequencyPlanner.FineLatency.ConvertFromBinary(_glue(_curr).ReadSetting(settingType, True), ROWS.rank, ROWS.resolution)
+                        flatRow = flatTable.FineLatencyTable.GetItem(cbxLoopBandwidth.SelectedIndex)
+                        numFine.ControlValue = FrequencyPlanner.FineLatency.ConvertFromBinary(_glue(_curr).ReadSetting(settingType, True), flatRow.rank, flatRow.resolution)
                         numFine.Enabled = True
                         lblFlatBits.Text = "0x" & _glue(_curr).ReadSetting(settingType, False).ToString("X")
-                        lblFlatResVal.Text = ROWS.resolution.ToString & " ps"
+                        lblFlatResVal.Text = flatRow.resolution.ToString & " ps"
                     Catch ex As Exception ' index out of bounds, pllN1HS value not found, can also occur if chipman freq plan is different
                         lblFlatActual.Text = ""
                         lblFlatBits.Text = ""
@@ -373,10 +373,10 @@ Public Class cltSi5368General : Implements ISettingControl
             ' Together with 624, only Si5369 reaches the FLAT write.
             If _glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5368 Or _glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5369 Then
                 Dim enteredFlat As Integer = 0
-                Dim ROWS As FrequencyPlanner.FineLatencyValues
+                Dim flatRow As FrequencyPlanner.FineLatencyValues
                 Dim flatBinary As Integer = 0
                 Try
-                    ROWS = flatTable.FineLatencyTable.GetItem(cbxLoopBandwidth.SelectedIndex)
+                    flatRow = flatTable.FineLatencyTable.GetItem(cbxLoopBandwidth.SelectedIndex)
                 Catch ex As Exception ' index out of bounds, pllN1HS value not found, can also occur if chipman freq plan is different
                     MakeMsgBox("Cannot set the FLAT value because the loop bandwidth (BWSEL_REG) selection is out of range.", ex)
                     Return
@@ -387,8 +387,8 @@ Public Class cltSi5368General : Implements ISettingControl
                     If numFine.ControlValue <> 0 Then
                         ' Snaps the picosecond entry to the row's resolution. With 10 ps
                         ' resolution, 37 ps gives 3.7, then 4 steps, so 40 ps.
-                        enteredFlat = CInt(numFine.ControlValue / ROWS.resolution) * ROWS.resolution
-                        flatBinary = FrequencyPlanner.FineLatency.ConvertFromPicosecond(enteredFlat, ROWS.rank, ROWS.resolution)
+                        enteredFlat = CInt(numFine.ControlValue / flatRow.resolution) * flatRow.resolution
+                        flatBinary = FrequencyPlanner.FineLatency.ConvertFromPicosecond(enteredFlat, flatRow.rank, flatRow.resolution)
                     End If
                 Catch ex As Exception
                     MakeMsgBox("Cannot set the FLAT value. attempted value (ps) = " & enteredFlat.ToString, ex)
