@@ -58,29 +58,29 @@ Public Class frmLoadIdle
         pbarLoad.Maximum = 100
         pbarLoad.Value = 0
 
-        Dim vclkmgr As PrecisionClock.PrecisionClkLowLevel
-        vclkmgr = New PrecisionClock.PrecisionClkLowLevel
+        Dim lowLevel As PrecisionClock.PrecisionClkLowLevel
+        lowLevel = New PrecisionClock.PrecisionClkLowLevel
         'Write new idle settings
         Try
             ' Each of the four devices sits at the next I2C address: map i goes to _i2cAddrBase +
             ' i, so the parsed set must hold at least four maps.
             For i As Integer = 0 To 3
                 'Load the idle to the DSPLL
-                vclkmgr.CommunicationMode = MCUInterface.F32xMCUCommunication.CommunicationModeType.I2C
-                vclkmgr.I2C_ADDRESS = _i2cAddrBase + i
+                lowLevel.CommunicationMode = MCUInterface.F32xMCUCommunication.CommunicationModeType.I2C
+                lowLevel.I2C_ADDRESS = _i2cAddrBase + i
                 ' Each device is opened, written and closed in turn, so only one connection is
                 ' open at a time.
-                vclkmgr.Open(_serialNumber)
-                vclkmgr.WriteMap(CType(objRegMapSet.Item(i), MCUInterface.RegisterMap))
-                vclkmgr.Close()
+                lowLevel.Open(_serialNumber)
+                lowLevel.WriteMap(CType(objRegMapSet.Item(i), MCUInterface.RegisterMap))
+                lowLevel.Close()
                 ' Four steps of 25 bring the bar exactly to its Maximum of 100.
                 pbarLoad.Value += 25
                 Application.DoEvents()
             Next
         Catch ex As Exception
             ' Close here so a failure between Open and Close does not leave the connection open.
-            If vclkmgr IsNot Nothing Then
-                vclkmgr.Close()
+            If lowLevel IsNot Nothing Then
+                lowLevel.Close()
             End If
             pbarLoad.Visible = False
             lblStatus.Text = "Cannot load the register maps to initialize the DSPLLs. Please check the EVB and computer connections and try again." & ControlChars.CrLf & ControlChars.CrLf & ex.Message
