@@ -175,19 +175,19 @@ Public Class cltSi5368General : Implements ISettingControl
             If settingType = PrecisionClockSettingType.DHOLD Or settingType = PrecisionClockSettingType.DHOLDPIN Then
                 If _glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5319 Then
                     ' On Si5319, both DHOLD and DHOLDPIN go to cbxDholdSi5319.
-                    cbxDholdSi5319.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                    cbxDholdSi5319.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
                 Else
-                    cbxDholdMode.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                    cbxDholdMode.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
                 End If
             ElseIf settingType = PrecisionClockSettingType.HIST_DEL Then
-                cbxHistoryDelay.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                cbxHistoryDelay.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
             ElseIf settingType = PrecisionClockSettingType.HIST_AVG Then
-                cbxHistoryAverage.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                cbxHistoryAverage.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
             ElseIf settingType = PrecisionClockSettingType.BWSEL_REG Then
-                cbxLoopBandwidth.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                cbxLoopBandwidth.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
 
             ElseIf settingType = PrecisionClockSettingType.RATE Then
-                ctlRateReg.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                ctlRateReg.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
             ElseIf settingType = PrecisionClockSettingType.CLAT Then
                 ' Without a frequency plan there is no fosc, so CLAT is shown as the raw register
                 ' value.
@@ -229,7 +229,7 @@ Public Class cltSi5368General : Implements ISettingControl
                 End If
 
             ElseIf settingType = PrecisionClockSettingType.fastlock Then
-                cbxFastLock.SelectedIndex = CType(_glue(_curr).ReadSetting(settingType, True), Integer)
+                cbxFastLock.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
             Else
                 MakeMsgBox("The type " & settingType.ToString & " is not available on the General tab.")
             End If

@@ -50,8 +50,8 @@ Public Class ctlSi5368OutputClocks
 
         ' Si5319 has one output, so the second output's format, the Hold Logic group and the skew
         ' group are hidden. Hold logic goes to the single HLOG combo instead.
-        If frmMain._glue(frmMain._curr).CurrentChipType = CType( _
-             PrecisionClock.ChipTypeOption.Si5319, PrecisionClock.ChipTypeOption) Then
+        If frmMain._glue(frmMain._curr).CurrentChipType = _
+             PrecisionClock.ChipTypeOption.Si5319 Then
             cbxSignalFormat2.ControlVisible = False
             gbxHoldLogic.Visible = False
             gbxIndependent.Visible = False
