@@ -1162,28 +1162,28 @@ Public Class frmMain
         Dim details As String = ""
 
         Try
-            serialNumMsg &= Identifier.Query(CType(_glue(_curr).dutPin, DUTBasePin).SerialNumber, Identifier.QueryTypeOption.QuerySerialNumber) & vbCrLf
+            serialNumMsg &= Identifier.Query(_glue(_curr).dutPin.SerialNumber, Identifier.QueryTypeOption.QuerySerialNumber) & vbCrLf
         Catch ex As Exception
             serialNumMsg &= "not available" & vbCrLf
             details &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
         End Try
 
         Try
-            versionMsg &= Identifier.Query(CType(_glue(_curr).dutPin, DUTBasePin).SerialNumber, Identifier.QueryTypeOption.QueryVersion) & vbCrLf
+            versionMsg &= Identifier.Query(_glue(_curr).dutPin.SerialNumber, Identifier.QueryTypeOption.QueryVersion) & vbCrLf
         Catch ex As Exception
             versionMsg &= "not available" & vbCrLf
             details &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
         End Try
 
         Try
-            CPLDCodeVerMsg &= Identifier.Query(CType(_glue(_curr).dutPin, DUTBasePin).SerialNumber, Identifier.QueryTypeOption.QueryCPLDCode) & vbCrLf
+            CPLDCodeVerMsg &= Identifier.Query(_glue(_curr).dutPin.SerialNumber, Identifier.QueryTypeOption.QueryCPLDCode) & vbCrLf
         Catch ex As Exception
             CPLDCodeVerMsg &= "not available" & vbCrLf
             details &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
         End Try
 
         Try
-            boardMsg &= Identifier.Query(CType(_glue(_curr).dutPin, DUTBasePin).SerialNumber, Identifier.QueryTypeOption.QueryBoard) & vbCrLf
+            boardMsg &= Identifier.Query(_glue(_curr).dutPin.SerialNumber, Identifier.QueryTypeOption.QueryBoard) & vbCrLf
         Catch ex As Exception
             boardMsg &= "not available" & vbCrLf
             details &= ex.Message & ex.StackTrace & vbCrLf & vbCrLf
