@@ -36,7 +36,6 @@ Public Class Operations
         Dim firmware As String = "MCU Firmware Version: "
         Dim cplddev As String = "CPLD Build: "
         Dim evbtype As String = "EVB Type: "
-        Dim result As String
 
         Try
             info &= PrecisionClockEVB.Identifier.Query(Me.MCU_ID, PrecisionClockEVB.Identifier.QueryTypeOption.SerialNumber) & vbCrLf
@@ -61,8 +60,7 @@ Public Class Operations
         Catch ex As Exception
             evbtype &= "not available" & vbCrLf
         End Try
-        result = info & firmware & cplddev & evbtype
-        Return result
+        Return info & firmware & cplddev & evbtype
     End Function
 
     ''' <summary>

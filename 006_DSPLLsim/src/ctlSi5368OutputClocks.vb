@@ -200,8 +200,7 @@ Public Class ctlSi5368OutputClocks
     Private _phaseOffsetResNs As Double  ' Phase Offset Resolution in ns
 
     Private Function ConvertSkew(ByVal twosCompSkew As Integer) As String
-        Dim psInFine As String = (twosCompSkew * _phaseOffsetResNs).ToString("f4")
-        Return psInFine
+        Return (twosCompSkew * _phaseOffsetResNs).ToString("f4")
     End Function
 
     ''' <summary>
@@ -211,8 +210,7 @@ Public Class ctlSi5368OutputClocks
     ''' </summary>
     Private Function ConvertSkewBinary(ByVal binarySkew As Byte) As String
 
-        Dim psInFine As String = (FineLatency.FindTwosComplement(True, 8, binarySkew) * _phaseOffsetResNs).ToString("f4")
-        Return psInFine
+        Return (FineLatency.FindTwosComplement(True, 8, binarySkew) * _phaseOffsetResNs).ToString("f4")
 
     End Function
 

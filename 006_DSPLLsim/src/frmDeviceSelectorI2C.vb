@@ -64,8 +64,7 @@ Public Class frmDeviceSelectorI2C
     ''' </summary>
     Public ReadOnly Property I2C_A2() As Byte
         Get
-            Dim a2 As Byte = 0
-            Return a2
+            Return 0
         End Get
     End Property
 

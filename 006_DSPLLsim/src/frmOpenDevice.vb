@@ -100,7 +100,6 @@ Public Class frmOpenDevice
 
     Private Sub frmOpenDevice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
-        Dim n As Integer
 
         CenterToParent()
         gbxA2.Visible = False
@@ -118,8 +117,7 @@ Public Class frmOpenDevice
                 rbDisconnect.Checked = True
             Else
                 cbxUSBDevices.Items.Clear()
-                n = ids.Length
-                For i = 0 To n - 1
+                For i = 0 To ids.Length - 1
                     cbxUSBDevices.Items.Add(ids(i))
                 Next
                 ' An empty but non-Nothing array makes this throw, and the Catch then shows the
