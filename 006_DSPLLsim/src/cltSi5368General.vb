@@ -62,14 +62,14 @@ Public Class cltSi5368General : Implements ISettingControl
 
     Public Sub LoadBWSELOptions()
         ' Sixteen entries cover BWSEL_REG values 0 through 15.
-        Dim bw As Integer = 16
+        Dim bwselCount As Integer = 16
 
         Dim index As Integer
         Dim s As ChipConfiguration.settingType
         Dim detlTip As String
         Dim k As Integer
         If _glue(_curr).planAnswerBW Is Nothing Then
-            For index = 0 To bw - 1
+            For index = 0 To bwselCount - 1
                 cbxLoopBandwidth.AddItem("BWSEL_REG = " & index.ToString)
             Next
 
@@ -80,24 +80,24 @@ Public Class cltSi5368General : Implements ISettingControl
             ' All 16 slots are first filled as out of range so that each item's index equals its
             ' BWSEL_REG value; the plan's valid values then overwrite only their own slot.
             ' SelectedIndex is written straight to the register, so this layout must hold.
-            For k = 0 To bw - 1
+            For k = 0 To bwselCount - 1
                 cbxLoopBandwidth.AddItem("Out of range (BWSEL_REG = " & k.ToString & ")")
             Next
 
             If Not _glue(_curr).planAnswerBW Is Nothing Then
-                Dim shortFlov As Integer
-                Dim totalPosiblePLLs As Double
+                Dim bwsel As Integer
+                Dim bandwidth As Double
                 For index = 0 To _glue(_curr).planAnswerBW.Count - 1
-                    shortFlov = _glue(_curr).planAnswerBW.GetkItem(index)
+                    bwsel = _glue(_curr).planAnswerBW.GetkItem(index)
                     ' Si5334D and none show whole Hz, so 1500 Hz gives "1500 Hz". Other chips show
                     ' kHz with two decimals, giving "1.50kHz".
                     If _glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5334D Or _glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.none Then
-                        totalPosiblePLLs = _glue(_curr).planAnswerBW.Get_f3dB_ByK(shortFlov)
-                        cbxLoopBandwidth.ControlItem(shortFlov) = totalPosiblePLLs.ToString("f0") & " Hz (BWSEL_REG = " & shortFlov.ToString & ")"
+                        bandwidth = _glue(_curr).planAnswerBW.Get_f3dB_ByK(bwsel)
+                        cbxLoopBandwidth.ControlItem(bwsel) = bandwidth.ToString("f0") & " Hz (BWSEL_REG = " & bwsel.ToString & ")"
 
                     Else
-                        totalPosiblePLLs = _glue(_curr).planAnswerBW.Get_f3dB_ByK(shortFlov) / 1000.0
-                        cbxLoopBandwidth.ControlItem(shortFlov) = totalPosiblePLLs.ToString("f2") & "kHz (BWSEL_REG = " & shortFlov.ToString & ")"
+                        bandwidth = _glue(_curr).planAnswerBW.Get_f3dB_ByK(bwsel) / 1000.0
+                        cbxLoopBandwidth.ControlItem(bwsel) = bandwidth.ToString("f2") & "kHz (BWSEL_REG = " & bwsel.ToString & ")"
                     End If
 
                 Next index
@@ -175,19 +175,19 @@ Public Class cltSi5368General : Implements ISettingControl
             If settingType = PrecisionClockSettingType.DHOLD Or settingType = PrecisionClockSettingType.DHOLDPIN Then
                 If _glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5319 Then
                     ' On Si5319, both DHOLD and DHOLDPIN go to cbxDholdSi5319.
-                    cbxDholdSi5319.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                    cbxDholdSi5319.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
                 Else
-                    cbxDholdMode.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                    cbxDholdMode.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
                 End If
             ElseIf settingType = PrecisionClockSettingType.HIST_DEL Then
-                cbxHistoryDelay.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                cbxHistoryDelay.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
             ElseIf settingType = PrecisionClockSettingType.HIST_AVG Then
-                cbxHistoryAverage.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                cbxHistoryAverage.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
             ElseIf settingType = PrecisionClockSettingType.BWSEL_REG Then
-                cbxLoopBandwidth.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                cbxLoopBandwidth.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
 
             ElseIf settingType = PrecisionClockSettingType.RATE Then
-                ctlRateReg.SelectedIndex = CInt(_glue(_curr).ReadSetting(settingType, True))
+                ctlRateReg.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
             ElseIf settingType = PrecisionClockSettingType.CLAT Then
                 ' Without a frequency plan there is no fosc, so CLAT is shown as the raw register
                 ' value.
@@ -209,16 +209,16 @@ Public Class cltSi5368General : Implements ISettingControl
                     numFine.Enabled = True
                     lblFlatResVal.Text = ""
                 Else
-                    Dim ROWS As FrequencyPlanner.FineLatencyValues
+                    Dim flatRow As FrequencyPlanner.FineLatencyValues
                     Try
                         ' The FLAT row is chosen by the current BWSEL selection, so BWSEL must be
                         ' set before FLAT is read. If the lookup fails, the Catch disables
                         ' numFine.
-                        ROWS = flatTable.FineLatencyTable.GetItem(cbxLoopBandwidth.SelectedIndex)
-                        numFine.ControlValue = FrequencyPlanner.FineLatency.ConvertFromBinary(_glue(_curr).ReadSetting(settingType, True), ROWS.rank, ROWS.resolution)
+                        flatRow = flatTable.FineLatencyTable.GetItem(cbxLoopBandwidth.SelectedIndex)
+                        numFine.ControlValue = FrequencyPlanner.FineLatency.ConvertFromBinary(_glue(_curr).ReadSetting(settingType, True), flatRow.rank, flatRow.resolution)
                         numFine.Enabled = True
                         lblFlatBits.Text = "0x" & _glue(_curr).ReadSetting(settingType, False).ToString("X")
-                        lblFlatResVal.Text = ROWS.resolution.ToString & " ps"
+                        lblFlatResVal.Text = flatRow.resolution.ToString & " ps"
                     Catch ex As Exception ' index out of bounds, pllN1HS value not found, can also occur if chipman freq plan is different
                         lblFlatActual.Text = ""
                         lblFlatBits.Text = ""
@@ -229,7 +229,7 @@ Public Class cltSi5368General : Implements ISettingControl
                 End If
 
             ElseIf settingType = PrecisionClockSettingType.fastlock Then
-                cbxFastLock.SelectedIndex = CType(_glue(_curr).ReadSetting(settingType, True), Integer)
+                cbxFastLock.SelectedIndex = _glue(_curr).ReadSetting(settingType, True)
             Else
                 MakeMsgBox("The type " & settingType.ToString & " is not available on the General tab.")
             End If
@@ -373,10 +373,10 @@ Public Class cltSi5368General : Implements ISettingControl
             ' Together with 624, only Si5369 reaches the FLAT write.
             If _glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5368 Or _glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5369 Then
                 Dim enteredFlat As Integer = 0
-                Dim ROWS As FrequencyPlanner.FineLatencyValues
+                Dim flatRow As FrequencyPlanner.FineLatencyValues
                 Dim flatBinary As Integer = 0
                 Try
-                    ROWS = flatTable.FineLatencyTable.GetItem(cbxLoopBandwidth.SelectedIndex)
+                    flatRow = flatTable.FineLatencyTable.GetItem(cbxLoopBandwidth.SelectedIndex)
                 Catch ex As Exception ' index out of bounds, pllN1HS value not found, can also occur if chipman freq plan is different
                     MakeMsgBox("Cannot set the FLAT value because the loop bandwidth (BWSEL_REG) selection is out of range.", ex)
                     Return
@@ -387,8 +387,8 @@ Public Class cltSi5368General : Implements ISettingControl
                     If numFine.ControlValue <> 0 Then
                         ' Snaps the picosecond entry to the row's resolution. With 10 ps
                         ' resolution, 37 ps gives 3.7, then 4 steps, so 40 ps.
-                        enteredFlat = CInt(numFine.ControlValue / ROWS.resolution) * ROWS.resolution
-                        flatBinary = FrequencyPlanner.FineLatency.ConvertFromPicosecond(enteredFlat, ROWS.rank, ROWS.resolution)
+                        enteredFlat = CInt(numFine.ControlValue / flatRow.resolution) * flatRow.resolution
+                        flatBinary = FrequencyPlanner.FineLatency.ConvertFromPicosecond(enteredFlat, flatRow.rank, flatRow.resolution)
                     End If
                 Catch ex As Exception
                     MakeMsgBox("Cannot set the FLAT value. attempted value (ps) = " & enteredFlat.ToString, ex)

@@ -50,8 +50,8 @@ Public Class ctlSi5368OutputClocks
 
         ' Si5319 has one output, so the second output's format, the Hold Logic group and the skew
         ' group are hidden. Hold logic goes to the single HLOG combo instead.
-        If frmMain._glue(frmMain._curr).CurrentChipType = CType( _
-             PrecisionClock.ChipTypeOption.Si5319, PrecisionClock.ChipTypeOption) Then
+        If frmMain._glue(frmMain._curr).CurrentChipType = _
+             PrecisionClock.ChipTypeOption.Si5319 Then
             cbxSignalFormat2.ControlVisible = False
             gbxHoldLogic.Visible = False
             gbxIndependent.Visible = False
@@ -200,8 +200,7 @@ Public Class ctlSi5368OutputClocks
     Private _phaseOffsetResNs As Double  ' Phase Offset Resolution in ns
 
     Private Function ConvertSkew(ByVal twosCompSkew As Integer) As String
-        Dim psInFine As String = (twosCompSkew * _phaseOffsetResNs).ToString("f4")
-        Return psInFine
+        Return (twosCompSkew * _phaseOffsetResNs).ToString("f4")
     End Function
 
     ''' <summary>
@@ -211,8 +210,7 @@ Public Class ctlSi5368OutputClocks
     ''' </summary>
     Private Function ConvertSkewBinary(ByVal binarySkew As Byte) As String
 
-        Dim psInFine As String = (FineLatency.FindTwosComplement(True, 8, binarySkew) * _phaseOffsetResNs).ToString("f4")
-        Return psInFine
+        Return (FineLatency.FindTwosComplement(True, 8, binarySkew) * _phaseOffsetResNs).ToString("f4")
 
     End Function
 
