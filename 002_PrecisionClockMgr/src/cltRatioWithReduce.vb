@@ -96,7 +96,7 @@ Public Class cltRatioWithReduce
     ''' <summary>
     ''' Starts at 19.44 MHz on both sides with a 1/1 ratio.
     ''' </summary>
-    Private Sub ctlRatioWithMath_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub cltRatioWithReduce_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RatioReset()
 
         _inputValue = 19440000.0

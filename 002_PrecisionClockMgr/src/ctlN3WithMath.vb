@@ -185,7 +185,7 @@ Public Class ctlN3WithMath
     ''' <summary>
     ''' Any F3_Hz value assigned before Load is replaced here by 16000 Hz, shown as "0.016000".
     ''' </summary>
-    Private Sub ctlRatioWithMath_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ctlN3WithMath_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Do stuff when loading
         _f3Frequency = 16000
 

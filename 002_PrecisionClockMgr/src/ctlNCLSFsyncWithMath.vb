@@ -56,7 +56,7 @@ Public Class ctlNCLSFsyncWithMath
         End Set
     End Property
 
-    Private Sub ctlRatioWithMath_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ctlNCLSFsyncWithMath_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ChangeCkoutFreq()
     End Sub
 

@@ -129,7 +129,7 @@ Public Class ctlNCLSWithMath
         End Set
     End Property
 
-    Private Sub ctlRatioWithMath_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ctlNCLSWithMath_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         UpdateLabels()
         ChangeCkoutFreq()
     End Sub

@@ -11,7 +11,7 @@ Public Class frmOpenDeviceI2C
         ids = list
     End Sub
 
-    Private Sub frmOpenDevice_Load(ByVal sender As Object, _
+    Private Sub frmOpenDeviceI2C_Load(ByVal sender As Object, _
             ByVal e As System.EventArgs) Handles MyBase.Load
         CenterToParent()
         cbxUSBDevices.Items.Clear()

@@ -36,7 +36,7 @@ Public Class frmLoadFile
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' 
-    Private Sub frmLoadIdle_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmLoadFile_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.CenterToParent()
 
         ' OK stays hidden until the work ends. With ControlBox off, the dialog cannot be closed

@@ -10,7 +10,7 @@ Public Class frmOpenDeviceI2C
         DoNothing
     End Enum
 
-    Private Sub frmOpenDevice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOpenDeviceI2C_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.CenterToParent()
         With cbxChipType.Items
             .Add("Si5374")

@@ -1,6 +1,6 @@
 Public Class frmPickDSPLL
 
-    Private Sub frmOpenDevice_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPickDSPLL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.CenterToParent()
     End Sub
 
