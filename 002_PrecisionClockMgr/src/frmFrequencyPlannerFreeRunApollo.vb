@@ -335,7 +335,7 @@ Public Class frmFrequencyPlannerFreeRunApollo
     ''' <summary>
     ''' Back pops the panel pushed by the last Next. Each Next pushes exactly one entry.
     ''' </summary>
-    Private Sub btnBackNC2LS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackPlans.Click, btnBackConfiguration.Click, btnBackOutputs.Click, btnBackResults.Click, btnBackSearch.Click, btnBackNCLS.Click
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackPlans.Click, btnBackConfiguration.Click, btnBackOutputs.Click, btnBackResults.Click, btnBackSearch.Click, btnBackNCLS.Click
         If _lastScreenStack.Count > 0 Then
             MakePanelVisible(_lastScreenStack.Pop)
         Else

@@ -1,7 +1,7 @@
 Partial Public Class frmFrequencyPlannerInexact2
     Inherits System.Windows.Forms.Form
 
-    Private Sub CtlRatioOut1_ChangedOutputFrequencyValue() Handles ctlFreqs.ChangedOutputFrequencyValue
+    Private Sub ctlFreqs_ChangedOutputFrequencyValue() Handles ctlFreqs.ChangedOutputFrequencyValue
         CtlRatioOut2.InputFrequencyHz = ctlFreqs.OutputFrequencyHz
         CtlRatioOut3.InputFrequencyHz = ctlFreqs.OutputFrequencyHz
         CtlRatioOut4.InputFrequencyHz = ctlFreqs.OutputFrequencyHz

@@ -198,7 +198,7 @@ SkipToHere:
         MakePanelVisible(PanelOption.Results)
     End Sub
 
-    Private Sub btnBackNC2LS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackResults.Click, btnBackPlans.Click, btnBackSearch.Click, btnBackN3.Click, btnBackNCLS.Click, btnBackConfiguration.Click
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackResults.Click, btnBackPlans.Click, btnBackSearch.Click, btnBackN3.Click, btnBackNCLS.Click, btnBackConfiguration.Click
         If _lastScreenStack.Count > 0 Then
             ' The stack holds boxed PanelOption values. Each Next pushes the panel it leaves, so
             ' Back pops the panel that was shown before the current one.

@@ -58,7 +58,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub mnnAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
+    Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
         Dim frm As New frmOpenDevice
         Dim result As String = System.Reflection.Assembly.GetAssembly(frm.GetType).GetName.Version.ToString
         MsgBox("Si537x Setting Utility " & result & vbCrLf & "Copyright " & Now.Year.ToString & " Example Corp" & vbCrLf & "Si537x EVB Software Release 3.1" & vbCrLf & "Build Date: April 3, 2012", MsgBoxStyle.Information, "About")

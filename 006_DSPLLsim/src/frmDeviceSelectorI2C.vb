@@ -145,7 +145,7 @@ Public Class frmDeviceSelectorI2C
     ''' <summary>
     ''' Runs on the UI thread after DoWork, the only place the version fields are read.
     ''' </summary>
-    Private Sub TestWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CheckForUpdatesWorker.RunWorkerCompleted
+    Private Sub CheckForUpdatesWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CheckForUpdatesWorker.RunWorkerCompleted
         If CheckUpdatesdownload Then
             lblSoftwareStatus.Text = "There is a new version of software available to download!"
             lblNewVersion.Text = CheckUpdatesnewV
