@@ -159,7 +159,7 @@ Public Class cltRatioWithReduce
     ''' <summary>
     ''' Enter in the input or ratio fields recomputes the output frequency.
     ''' </summary>
-    Private Sub keydowneventhandler(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudFin.KeyUp, nudDenominator.KeyUp, nudNumerator.KeyUp
+    Private Sub keyupeventhandler(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudFin.KeyUp, nudDenominator.KeyUp, nudNumerator.KeyUp
         If e.KeyData = Keys.Enter Then
             btnCalculateOutput_Click(sender, e)
         End If
@@ -168,7 +168,7 @@ Public Class cltRatioWithReduce
     ''' <summary>
     ''' Enter in the output field recomputes the ratio instead.
     ''' </summary>
-    Private Sub keydowneventhandler2(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudFout.KeyUp
+    Private Sub keyupeventhandler2(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudFout.KeyUp
         If e.KeyData = Keys.Enter Then
             btnUpdateRatio_Click(sender, e)
         End If

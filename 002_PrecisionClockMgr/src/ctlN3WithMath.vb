@@ -206,7 +206,7 @@ Public Class ctlN3WithMath
     ' ***
     ' Respond when the user hits the Enter key.
     ' ***
-    Private Sub keydowneventhandler(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudN3.KeyUp
+    Private Sub keyupeventhandler(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudN3.KeyUp
         ' Only recomputes CKIN; ChangedN3Value is not raised from here.
         If e.KeyData = Windows.Forms.Keys.Enter Then
             ChangeCkinFreq()

@@ -69,7 +69,7 @@ Public Class ctlNCLSFsyncWithMath
         RaiseEvent ChangedLSValue()
     End Sub
 
-    Private Sub keydowneventhandler(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudNC_LS.KeyUp
+    Private Sub keyupeventhandler(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudNC_LS.KeyUp
         If e.KeyData = Keys.Enter Then
             ChangeCkoutFreq()
         End If

@@ -139,7 +139,7 @@ Public Class ctlNCLSWithMath
         RaiseEvent ChangedLSValue()
     End Sub
 
-    Private Sub keydowneventhandler(ByVal sender As Object, ByVal e As KeyEventArgs) Handles nudNC_LS.KeyUp
+    Private Sub keyupeventhandler(ByVal sender As Object, ByVal e As KeyEventArgs) Handles nudNC_LS.KeyUp
         If e.KeyData = Keys.Return Then
             ChangeCkoutFreq()
         End If

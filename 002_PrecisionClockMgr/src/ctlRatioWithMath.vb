@@ -109,7 +109,7 @@ Public Class ctlRatioWithMath
     ''' <summary>
     ''' Enter recomputes the output but raises no ChangedOutputFrequencyValue.
     ''' </summary>
-    Private Sub keydowneventhandler(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudNumerator.KeyUp, nudDenominator.KeyUp
+    Private Sub keyupeventhandler(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles nudNumerator.KeyUp, nudDenominator.KeyUp
         If e.KeyData = Keys.Enter Then
             ChangeOutputFreq()
         End If
