@@ -26,10 +26,10 @@ Public Class ctlCkinWithRateAndFsout
         ' make sure we display _something_ if user puts focus on the 
         ' input frequency box, even if the FSOUT text box hasn't been
         ' changed since the last init
-        Me._inputFreqHz = Me._fsOut
+        Me._inputFreqHz = Me._fsOut << Math.Max(Me.cbxCkinrate.SelectedIndex, 0)
         ' Hz shown as MHz to six places: 12288000 gives "12.288000".
         Me.tbxFsout.Text = (fsout / 1000000).ToString("f6")
-        Me.tbxCkin.Text = Me.tbxFsout.Text
+        Me.tbxCkin.Text = (Me._inputFreqHz / 1000000).ToString("f6")
     End Sub
     Public Sub SetChannel(ByVal channel As Byte)
         Me.lblCkinrate.Text = "CLKIN" + channel.ToString + "RATE"
