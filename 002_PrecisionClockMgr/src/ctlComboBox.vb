@@ -23,8 +23,9 @@ Public Class ctlComboBox
             Return Me.ComboBox1.SelectedIndex
         End Get
         Set(ByVal value As Integer)
+            Dim changed As Boolean = Me.ComboBox1.SelectedIndex <> value
             Me.ComboBox1.SelectedIndex = value
-            RaiseEvent Selected_Index_Changed()
+            If Not changed Then RaiseEvent Selected_Index_Changed()
         End Set
     End Property
     Property ControlEnabled() As Boolean

@@ -118,8 +118,9 @@ Public Class ctlNumberBox
             Return Convert.ToDouble(Me.NumericUpDown.Value)
         End Get
         Set(ByVal Value As Double)
+            Dim changed As Boolean = Me.NumericUpDown.Value <> CDec(Value)
             Me.NumericUpDown.Value = CDec(Value)
-            RaiseEvent ControlValueChanged()
+            If Not changed Then RaiseEvent ControlValueChanged()
         End Set
     End Property
 
@@ -128,8 +129,9 @@ Public Class ctlNumberBox
             Return Convert.ToInt64(Me.NumericUpDown.Value)
         End Get
         Set(ByVal Value As Long)
+            Dim changed As Boolean = Me.NumericUpDown.Value <> CDec(Value)
             Me.NumericUpDown.Value = CDec(Value)
-            RaiseEvent ControlValueChanged()
+            If Not changed Then RaiseEvent ControlValueChanged()
         End Set
     End Property
 
