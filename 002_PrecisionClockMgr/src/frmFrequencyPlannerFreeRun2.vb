@@ -194,7 +194,8 @@ Public Class frmFrequencyPlannerFreeRun2
 
         If rbXAXBFreq.Checked = True Then
             Dim d As Double = CDbl(nudXAXBFreq.Value)
-            If _chipType = PrecisionClock.ChipTypeOption.DSPLL_LPREFN3_Unlocked Then
+            If _chipType = PrecisionClock.ChipTypeOption.DSPLL_LPREFN3_Unlocked Or _
+            _chipType = PrecisionClock.ChipTypeOption.DSPLL_LPREFUS Then
                 If d < 37 Or d > 41 Then
                     MsgBox("XA-XB frequency is out of range. Valid range: 37 to 41 MHz")
                     Exit Sub
@@ -202,8 +203,8 @@ Public Class frmFrequencyPlannerFreeRun2
             Else
                 ' And binds tighter than Or, so this reads d < 37 Or (d > 41 And d < 55) Or (d >
                 ' 61 And d < 109) Or d > 125.5. The accepted bands are therefore 37–41, 55–61 and
-                ' 109–125.5 MHz. Every chip type except DSPLL_LPREFN3_Unlocked takes this
-                ' three-band test, DSPLL_LPREFUS included.
+                ' 109–125.5 MHz. Every chip type except DSPLL_LPREFN3_Unlocked and DSPLL_LPREFUS
+                ' takes this three-band test.
                 If d < 37 Or d > 41 And d < 55 Or d > 61 And d < 109 _
                 Or d > 125.5 Then
                     MsgBox("XA-XB frequency is out of range. Valid ranges: 37 to 41 MHz, 55 to 66 MHz, and 109 to 125.5 MHz")
