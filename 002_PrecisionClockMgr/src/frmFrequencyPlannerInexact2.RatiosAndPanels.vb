@@ -21,6 +21,7 @@ Partial Public Class frmFrequencyPlannerInexact2
     Private Sub CtlRatioOut2_ChangedOutputFrequencyValue() Handles CtlRatioOut2.ChangedOutputFrequencyValue
         If cbxEnableFSYNC.Checked Then
             CtlNCLSFsyncWithMath1.CKOUT2 = CLng(CtlRatioOut2.OutputFrequencyHz)
+            CtlRatioOut5.InputFrequencyHz = CtlRatioOut2.OutputFrequencyHz
         Else
             CtlRatioOut5.InputFrequencyHz = ctlFreqs.OutputFrequencyHz
         End If
