@@ -41,7 +41,7 @@ Public Class cltSi5368General : Implements ISettingControl
         gbxLatency.Visible = False
 
 
-        ' This chip set differs from the fastlock check in UpdateAllControls. Check both when
+        ' This chip set matches the fastlock check in UpdateAllControls. Check both when
         ' adding a chip.
         If (_glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5334D) Or (_glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5368) Then
             cbxFastLock.Visible = True
@@ -144,7 +144,7 @@ Public Class cltSi5368General : Implements ISettingControl
         ' Reloading from the device clears any ICAL highlight left by an earlier user change.
         btnIcal.BackColor = SystemColors.Control
 
-        If (_glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5369A) Or (_glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5368) Or (_glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5365) Then
+        If (_glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5334D) Or (_glue(_curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5368) Then
             Me.UpdateControl(PrecisionClockSettingType.fastlock)
         End If
         UpdateControl(PrecisionClockSettingType.RATE)
