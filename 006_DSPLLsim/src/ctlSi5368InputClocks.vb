@@ -80,8 +80,9 @@ Public Class ctlSi5368InputClocks
     End Sub
 
     ''' <summary>
-    ''' Only this handler, the two pin handlers and the refresh methods look at allowUpdate. The
-    ''' plain setting handlers below write even while a refresh is setting their index.
+    ''' Only this handler, the two pin handlers, the CS enable step of the manual clock selection
+    ''' handler and the refresh methods look at allowUpdate. The plain setting handlers below write
+    ''' even while a refresh is setting their index.
     ''' </summary>
     Private Sub cbxInputClockSwitch_Selected_Index_Changed() Handles cbxInputClockSwitch.Selected_Index_Changed
         If frmMain._glue(frmMain._curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5319 Then Exit Sub
@@ -149,7 +150,7 @@ Public Class ctlSi5368InputClocks
         frmMain._glue(frmMain._curr).WriteSetting(PrecisionClockSettingType.CKSEL_PIN, Me.cbxManualClockSelection.SelectedIndex, False)
         ' The enable bits are set only when index 1 is selected. Every other index, including -1,
         ' clears them.
-        frmMain._glue(frmMain._curr).SetCSOutputEnableBits(frmMain.GetLetter(frmMain._curr), (Me.cbxManualClockSelection.SelectedIndex = 1))
+        If frmMain._glue(frmMain._curr).allowUpdate = True Then frmMain._glue(frmMain._curr).SetCSOutputEnableBits(frmMain.GetLetter(frmMain._curr), (Me.cbxManualClockSelection.SelectedIndex = 1))
     End Sub
 
     Private Sub cbxValTime_Selected_Index_Changed() Handles cbxValTime.Selected_Index_Changed

@@ -191,6 +191,11 @@ Public Class DSPLLsimTests
             Find(Of ctlComboBox)(f, "cbxManualClockSelection").SelectedIndex = selection
             Assert.Equal(others Or 2 * selection, CInt(frmMain._glue(1).dutPin.ReadRegister(2)))
         Next
+        ' a refresh of the manual selection leaves the input clock switch's manual mode standing
+        frmMain._glue(1).dut.WriteSetting(PrecisionClockSettingType.AUTOSEL_REG, 0UL)
+        frmMain._glue(1).dut.WriteSetting(PrecisionClockSettingType.CKSEL_PIN, 0UL)
+        Run(f, "mnuReadAll_Click", Nothing, EventArgs.Empty)
+        Assert.True(frmMain._glue(1).IsAutoselSetToManual)
         f.Hide()
     End Sub
 
