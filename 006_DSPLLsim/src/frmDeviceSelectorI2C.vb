@@ -125,8 +125,7 @@ Public Class frmDeviceSelectorI2C
 
     ''' <summary>
     ''' Runs off the UI thread, so it only sets fields; the labels are updated in
-    ''' RunWorkerCompleted. Any failure is swallowed and leaves the flag False, which reads as up to
-    ''' date.
+    ''' RunWorkerCompleted. Any failure is passed on to RunWorkerCompleted through e.Error.
     ''' </summary>
     Private Sub CheckForUpdatesWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles CheckForUpdatesWorker.DoWork
         CheckUpdatesnewV = ""
@@ -138,7 +137,7 @@ Public Class frmDeviceSelectorI2C
                 CheckUpdatesdownload = True
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -146,7 +145,11 @@ Public Class frmDeviceSelectorI2C
     ''' Runs on the UI thread after DoWork, the only place the version fields are read.
     ''' </summary>
     Private Sub CheckForUpdatesWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CheckForUpdatesWorker.RunWorkerCompleted
-        If CheckUpdatesdownload Then
+        If e.Error IsNot Nothing Then
+            Me.gbxDownload.Visible = False
+            lblCurrentVersionNoUpdate.Visible = True
+            lblCurrentVersionNoUpdate.Text = "Could not check for software updates. " & vbCrLf & "Si537x DSPLLsim Version: " & "3.1"
+        ElseIf CheckUpdatesdownload Then
             lblSoftwareStatus.Text = "There is a new version of software available to download!"
             lblNewVersion.Text = CheckUpdatesnewV
             Me.gbxDownload.Visible = True
