@@ -42,9 +42,13 @@ Public Class frmLoadIdle
         Try
             'Parse idles file into an array of register maps
             If _chipType = PrecisionClock.ChipTypeOption.Si5374 Or _chipType = PrecisionClock.ChipTypeOption.Si5376 Then
-                objRegMapSet = parser.ParseMultipleRegMapSections(New IO.StreamReader(System.Reflection.Assembly.GetAssembly(New frmMsgBox().GetType).GetManifestResourceStream("DSPLLsim.Si5374_idles.txt")))
+                Using reader As New IO.StreamReader(System.Reflection.Assembly.GetAssembly(GetType(frmMsgBox)).GetManifestResourceStream("DSPLLsim.Si5374_idles.txt"))
+                    objRegMapSet = parser.ParseMultipleRegMapSections(reader)
+                End Using
             Else
-                objRegMapSet = parser.ParseMultipleRegMapSections(New IO.StreamReader(System.Reflection.Assembly.GetAssembly(New frmMsgBox().GetType).GetManifestResourceStream("DSPLLsim.Si5375_idles.txt")))
+                Using reader As New IO.StreamReader(System.Reflection.Assembly.GetAssembly(GetType(frmMsgBox)).GetManifestResourceStream("DSPLLsim.Si5375_idles.txt"))
+                    objRegMapSet = parser.ParseMultipleRegMapSections(reader)
+                End Using
             End If
         Catch ex As Exception
             pbarLoad.Visible = False

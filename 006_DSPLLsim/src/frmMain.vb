@@ -258,15 +258,19 @@ Public Class frmMain
             ' Si5374 and Si5376 share the Si5374 idle maps, and every other chip type uses the
             ' Si5375 file. Both are embedded resources of this assembly.
             If fSelect.ChipType = PrecisionClock.ChipTypeOption.Si5374 Or fSelect.ChipType = PrecisionClock.ChipTypeOption.Si5376 Then
-                idleMapList = cr.ParseMultipleRegMapSections(New IO.StreamReader( _
+                Using reader As New IO.StreamReader( _
                     System.Reflection.Assembly. _
-                            GetAssembly((New frmMsgBox).GetType()). _
-                            GetManifestResourceStream("DSPLLsim.Si5374_idles.txt")))
+                            GetAssembly(GetType(frmMsgBox)). _
+                            GetManifestResourceStream("DSPLLsim.Si5374_idles.txt"))
+                    idleMapList = cr.ParseMultipleRegMapSections(reader)
+                End Using
             Else
-                idleMapList = cr.ParseMultipleRegMapSections(New IO.StreamReader( _
+                Using reader As New IO.StreamReader( _
                     System.Reflection.Assembly. _
-                            GetAssembly((New frmMsgBox).GetType()). _
-                            GetManifestResourceStream("DSPLLsim.Si5375_idles.txt")))
+                            GetAssembly(GetType(frmMsgBox)). _
+                            GetManifestResourceStream("DSPLLsim.Si5375_idles.txt"))
+                    idleMapList = cr.ParseMultipleRegMapSections(reader)
+                End Using
             End If
 
             ' initialize the devices and glue
