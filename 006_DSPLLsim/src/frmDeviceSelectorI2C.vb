@@ -130,26 +130,18 @@ Public Class frmDeviceSelectorI2C
     Private Sub CheckForUpdatesWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles CheckForUpdatesWorker.DoWork
         CheckUpdatesnewV = ""
         CheckUpdatesdownload = False
-        Try
-            Dim chk As New SoftwareVersionChecker("Si537x EVB Software", True, "3.1")
-            If chk.CheckIfUpdateNeeded() Then
-                CheckUpdatesnewV = "New Version: " & chk.NewVersionNumber
-                CheckUpdatesdownload = True
-            End If
-        Catch ex As Exception
-            Throw
-        End Try
+        Dim chk As New SoftwareVersionChecker("Si537x EVB Software", True, "3.1")
+        If chk.CheckIfUpdateNeeded() Then
+            CheckUpdatesnewV = "New Version: " & chk.NewVersionNumber
+            CheckUpdatesdownload = True
+        End If
     End Sub
 
     ''' <summary>
     ''' Runs on the UI thread after DoWork, the only place the version fields are read.
     ''' </summary>
     Private Sub CheckForUpdatesWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles CheckForUpdatesWorker.RunWorkerCompleted
-        If e.Error IsNot Nothing Then
-            Me.gbxDownload.Visible = False
-            lblCurrentVersionNoUpdate.Visible = True
-            lblCurrentVersionNoUpdate.Text = "Could not check for software updates. " & vbCrLf & "Si537x DSPLLsim Version: " & "3.1"
-        ElseIf CheckUpdatesdownload Then
+        If CheckUpdatesdownload Then
             lblSoftwareStatus.Text = "There is a new version of software available to download!"
             lblNewVersion.Text = CheckUpdatesnewV
             Me.gbxDownload.Visible = True
@@ -157,7 +149,8 @@ Public Class frmDeviceSelectorI2C
         Else
             Me.gbxDownload.Visible = False
             lblCurrentVersionNoUpdate.Visible = True
-            lblCurrentVersionNoUpdate.Text = "Your software is up to date. " & vbCrLf & "Si537x DSPLLsim Version: " & "3.1"
+            ' A failed check leaves the flag False, so it lands here with e.Error set.
+            lblCurrentVersionNoUpdate.Text = If(e.Error Is Nothing, "Your software is up to date. ", "Could not check for software updates. ") & vbCrLf & "Si537x DSPLLsim Version: " & "3.1"
         End If
     End Sub
 
