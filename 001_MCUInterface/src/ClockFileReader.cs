@@ -106,6 +106,7 @@ namespace MCUInterface
 							// we never found anything - this is an empty section
 							return null;
 						}
+						writer.Close();
 						break;	// escape from loop
 					}
 					// Matched as a substring. "#END_REGISTER_MAP" does not contain "#REGISTER_MAP"
@@ -292,9 +293,10 @@ namespace MCUInterface
 					if (readNow == true)
 					{
 						// Keeps only the text between the first and second '#'. A line with no '#'
-						// has no split[1] and throws IndexOutOfRangeException.
+						// is left out.
 						string[] split = line.Split(new char[] { '#' });
-						rtnStr.AppendLine(split[1]);
+						if (split.Length > 1)
+							rtnStr.AppendLine(split[1]);
 					}
 				}
 			}
@@ -477,9 +479,10 @@ namespace MCUInterface
 						if (readNow == true)
 						{
 							// Keeps the text between the first and second '#'; a line with no '#'
-							// throws IndexOutOfRangeException.
+							// is left out.
 							string[] split = line.Split(new char[] {'#'});
-							lines.Add(split[1]);
+							if (split.Length > 1)
+								lines.Add(split[1]);
 						}
 					}
 				}

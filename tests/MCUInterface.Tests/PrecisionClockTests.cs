@@ -132,6 +132,8 @@ namespace MCUInterface.Tests
 
 			new Si537xFileMgr(ChipTypeOption.Si5375, duts, pins, plans, new int[4], new int[4], new LoopBandwidthValues[4], new double[4]).SaveFile(file);
 			Assert.Equal(4, new ClockFileReader().ParseMultipleRegMapSections(file).Count);
+			// a blank line after a profile, as an editor leaves it
+			File.WriteAllText(file, File.ReadAllText(file).Replace("#END_PROFILE\r\n", "#END_PROFILE\r\n\r\n"));
 
 			PrecisionClk[] read = new PrecisionClk[4];
 			for (int i = 0; i < 4; i++)

@@ -51,14 +51,16 @@ namespace MCUInterface.Tests
 		[Fact]
 		public void MultipleSectionsAreReturnedInFileOrder()
 		{
-			string text = "# header\n#REGISTER_MAP\n0, 01h\n1, 02h\n#END_REGISTER_MAP\n#REGISTER_MAP\n0, 03h\n#END_REGISTER_MAP\n";
+			string text = "# header\n#REGISTER_MAP\n0, 01h\n1, 02h\n#END_REGISTER_MAP\n#REGISTER_MAP\n0, 03h\n#END_REGISTER_MAP\n#REGISTER_MAP\n0, 04h\n";
 
 			ArrayList maps = new ClockFileReader().ParseMultipleRegMapSections(Reader(text));
 
-			Assert.Equal(2, maps.Count);
+			Assert.Equal(3, maps.Count);
 			Assert.Equal(2, ((RegisterMap)maps[0]).Count);
 			Assert.Equal(2, ((RegisterMap)maps[0]).GetRegister(1));
 			Assert.Equal(3, ((RegisterMap)maps[1]).GetRegister(0));
+			// a section the input ends in before its end token
+			Assert.Equal(4, ((RegisterMap)maps[2]).GetRegister(0));
 		}
 
 		[Fact]
