@@ -1035,6 +1035,7 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuReadAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReadAll.Click
+        pbarLoading.Value = 0
         ReadAllTabs()
         WriteStatusMsg("Read all completed")
     End Sub

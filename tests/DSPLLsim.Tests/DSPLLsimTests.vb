@@ -133,7 +133,9 @@ Public Class DSPLLsimTests
         Assert.Equal(2, Board(0, 0) And 2)
 
         Board(0, 0, Board(0, 0) And Not 2)
-        Run(f, "mnuReadAll_Click", Nothing, EventArgs.Empty)
+        For i As Integer = 1 To 3
+            Run(f, "mnuReadAll_Click", Nothing, EventArgs.Empty)
+        Next
         Assert.Equal(0, bypass.SelectedIndex)
 
         Board(0, 0, Board(0, 0) Or 2)
