@@ -183,11 +183,11 @@ Public Class ctlN3WithMath
 #Region ". . . Private Events . . ."
 
     ''' <summary>
-    ''' Any F3_Hz value assigned before Load is replaced here by 16000 Hz, shown as "0.016000".
+    ''' Without an F3_Hz value assigned before Load, f3 starts at 16000 Hz, shown as "0.016000".
     ''' </summary>
     Private Sub ctlN3WithMath_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Do stuff when loading
-        _f3Frequency = 16000
+        If _f3Frequency = 0 Then _f3Frequency = 16000
 
         ' Update the labels.
         UpdateLabels()
