@@ -29,7 +29,7 @@ Public Class ctlComboBoxIndexByString
     ''' <value>For now, don't use the set.</value>
     ''' <returns>Returns the object that matches.</returns>
     ''' <remarks>Use SelectdString to find out what is currently selected.</remarks>
-    Default Public Property ControlItem(ByVal key As String) As String
+    Default Public Property ControlItem(ByVal key As String) As Object
         Get
             ' Notice that if the key doesn't exist, you will get nothing returned, which is correct.
             ' This will crash if it somehow finds something in the _keys array that aren't in the box.
@@ -40,10 +40,10 @@ Public Class ctlComboBoxIndexByString
                 Return ComboBox1.Items(index)
             End If
         End Get
-        Set(ByVal value As String)
+        Set(ByVal value As Object)
             Dim index As Integer = _keys.IndexOf(key)
             If index > -1 Then
-                ' Replaces the shown item with the string; its key stays the same.
+                ' Replaces the shown item with the value; its key stays the same.
                 ComboBox1.Items(index) = value
             End If
         End Set
