@@ -416,13 +416,9 @@ Public Class ctlSi5368Status
             Dim value As Byte = CByte(0)
 
             Try
-                ' FOS1, FOS2 and LOS2 flags are written only for Si5319_A, Si5347_B and Si5374-6.
-                ' Every other chip type clears only the LOL, LOSX and LOS1 flags.
-                If (frmMain._glue(frmMain._curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5319_A) Or _
-                    (frmMain._glue(frmMain._curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5347_B) Or _
-                    (frmMain._glue(frmMain._curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5374) Or _
-                    (frmMain._glue(frmMain._curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5375) Or _
-                    (frmMain._glue(frmMain._curr).CurrentChipType = PrecisionClock.ChipTypeOption.Si5376) Then
+                ' FOS1, FOS2 and LOS2 flags are written for every chip type that shows their lamps,
+                ' that is all but Si5316_A, which clears only the LOL, LOSX and LOS1 flags.
+                If (frmMain._glue(frmMain._curr).CurrentChipType <> PrecisionClock.ChipTypeOption.Si5316_A) Then
                     ' All writes share one Try block. If one write fails, the writes after it are
                     ' skipped and a single message is shown.
                     frmMain._glue(frmMain._curr).WriteSetting(PrecisionClockSettingType.FOS1_FLG, CInt(value), True)
